@@ -1,0 +1,62 @@
+Public Class MainForm
+
+    Public Shared Sub Main()
+        System.Windows.Forms.Application.Run(New MainForm())
+    End Sub
+
+    Private Sub cmdOrder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOrder.Click
+        Dim frm As New OrderForm
+
+        frm.Show()
+    End Sub
+
+    Private Sub cmdReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReset.Click
+        Dim frm As New InitForm
+
+        frm.Show()
+    End Sub
+
+    Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    End Sub
+
+
+    Private Sub ShowSelectCustomer()
+        Dim cst As New Customer
+        Dim cstList As DataTable = cst.GetCustomers
+
+        ' Members are set before DataSource so binding starts with these columns.
+        lstCustomers.ValueMember = "CustomerID"
+        lstCustomers.DisplayMember = "CustomerName"
+        lstCustomers.DataSource = cstList
+
+        lstCustomers.Visible = True
+        lblCustomers.Visible = True
+        cmdOrder.Visible = True
+
+    End Sub
+
+    Private Sub ShowEmployeeName()
+        Dim dt As New SQLCEData
+        Dim stts As StatusData = dt.GetStatus
+
+        If Not stts Is Nothing Then
+            ' EmpID 0 means no employee is set; customers and the order button stay hidden.
+            If stts.EmpID <> 0 Then
+                lblEmpNameLabel.Visible = True
+                Dim empName As New Employee(stts.EmpID)
+                lblEmployeeName.Text = empName.Post + "  " + empName.Name
+                lblEmployeeName.Visible = True
+                ShowSelectCustomer()
+            End If
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Runs whenever the form regains focus, such as after the reset screen, so the employee and
+    ''' customer list are reread each time.
+    ''' </summary>
+    Private Sub MainForm_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
+        ShowEmployeeName()
+    End Sub
+End Class
