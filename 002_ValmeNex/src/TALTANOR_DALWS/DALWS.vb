@@ -57,7 +57,7 @@ Namespace TALTANOR_DALWS
             ' This assignment runs through the shadowed Url setter. MyBase.Url is still unset at
             ' this point, so the setter leaves the credentials alone and the If below decides
             ' them.
-            Me.Url = Global.ValmeNex.My.MySettings.Default.ValmeNex_TALTANOR_DALWS_DALWS
+            Me.Url = Global.ValmeNex.Settings.Default.ValmeNex_DALWS_DALWS
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true
                 ' The constructor chose this value, not a caller. Leaving the flag false lets a

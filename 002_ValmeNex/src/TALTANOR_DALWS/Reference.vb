@@ -138,4 +138,47 @@ Namespace TALTANOR_DALWS
     ''' </summary>
     Public Delegate Sub ShipAndBilllCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
     
+    Partial Public Class GetOrderInfoCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As ASPNETKITDataSet.OrderInfoDataTable
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),ASPNETKITDataSet.OrderInfoDataTable)
+            End Get
+        End Property
+    End Class
+    
+    Partial Public Class GetCustomersInfoCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As ASPNETKITDataSet.CustomersDataTable
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),ASPNETKITDataSet.CustomersDataTable)
+            End Get
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' LANDETRA's typed dataset, under the name that this proxy and MainForm give it.
+    ''' </summary>
+    Public Class ASPNETKITDataSet
+        Inherits Global.LANDETRA.ASPNETKITDataSet
+    End Class
+    
 End Namespace

@@ -179,7 +179,7 @@ Namespace ASPNETKITDataSetTableAdapters
         <System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitConnection()
             Me.m_connection = New System.Data.SqlClient.SqlConnection
-            Me.m_connection.ConnectionString = Global.LANDETRA.My.MySettings.Default.ASPNETKITConnectionString
+            Me.m_connection.ConnectionString = Global.LANDETRA.Settings.Default.ASPNETKITConnectionString
         End Sub
         
         <System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
