@@ -1,0 +1,1 @@
+<%@ WebService Language="C#" Class="ASP.NET.KIT.TALTANOR_WS.TALTANOR_WebService" %>
