@@ -1,0 +1,35 @@
+// Stand-in for the in-process System.Data.SqlClient types that a SQL CLR procedure uses inside SQL
+// Server ("context connection=true"). Compiled into the procedure's assembly (010_ALVITRO), where
+// they take the place of System.Data's; the command runs through SqlContext.Pipe on the SQL Server
+// stand-in's own database.
+using System.Collections.Generic;
+
+namespace System.Data.SqlClient
+{
+    public class SqlConnection : IDisposable
+    {
+        public SqlConnection(string connectionString) { }
+
+        public void Open()
+        {
+            if (Microsoft.SqlServer.Server.SqlContext.Host == null)
+                throw new InvalidOperationException("The context connection is only available inside the SQL Server stand-in.");
+        }
+
+        public void Dispose() { }
+    }
+
+    public class SqlCommand
+    {
+        public SqlCommand(string commandText, SqlConnection connection) { CommandText = commandText; }
+        public string CommandText { get; set; }
+        public List<SqlParameter> Parameters { get; } = new List<SqlParameter>();
+    }
+
+    public class SqlParameter
+    {
+        public SqlParameter(string parameterName, object value) { ParameterName = parameterName; Value = value; }
+        public string ParameterName { get; set; }
+        public object Value { get; set; }
+    }
+}
