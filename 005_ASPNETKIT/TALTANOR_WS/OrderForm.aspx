@@ -11,5 +11,5 @@
 <asp:TemplateField HeaderText="数量"><ItemTemplate><asp:TextBox ID="Quantity" runat="server" /></ItemTemplate></asp:TemplateField>
 </Columns>
 </asp:GridView>
-<asp:Button runat="server" Text="注文確定" OnClick="Confirm_Click" />
+<asp:Button ID="ConfirmOrder" runat="server" Text="注文確定" OnClick="Confirm_Click" />
 </form></body></html>
