@@ -14,7 +14,7 @@ Public Class BillShipSheetCode
 
     Private billShipSheet As Excel.Worksheet
     Public Sub New(ByVal MainClass As OfficeCodeBehind)
-        mainClass = MainClass
+        Me.mainClass = MainClass
     End Sub
     ''' <summary>
     ''' Clearing must come before ShipAndBill, because clearing uses the previous ordersLength and

@@ -12,8 +12,8 @@ Public Class DocumentBuilder
 	Private data As TALTANOR_WS.BillAndShipReturn
 
 	Friend Sub New(ByVal MainClass As OfficeCodeBehind, ByVal Data As TALTANOR_WS.BillAndShipReturn)
-		mainClass = MainClass
-		data = Data
+		Me.mainClass = MainClass
+		Me.data = Data
 	End Sub
 
 	Friend Sub CreateBillDocument()

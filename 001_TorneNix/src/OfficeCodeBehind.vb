@@ -17,7 +17,7 @@ Public Class OfficeCodeBehind
     Friend WithEvents ThisApplication As Excel.Application
 
 
-    Private billShipSheet As BillShip
+    Private billShipSheet As BillShipSheetCode
 
     Private stockMaintenanceSheet As StockMaintenance
 
@@ -100,7 +100,7 @@ Public Class OfficeCodeBehind
 
             Case "請求書・出庫指示書"
                 If billShipSheet Is Nothing Then
-                    billShipSheet = New BillShip(Me)
+                    billShipSheet = New BillShipSheetCode(Me)
                 End If
                 billShipSheet.SheetActivate(sheet)
 

@@ -1,3 +1,10 @@
+Imports Excel = Microsoft.Office.Interop.Excel
+
+''' <summary>
+''' This receives the downloaded master data and the worksheet to fill.
+''' </summary>
+Public Delegate Sub MasterDataCallback(ByVal MasterData As TorneNix.TALTANOR_WS.MasterData, ByVal sheet As Excel.Worksheet)
+
 ''' <summary>
 ''' Workbook host item built by the runtime. On Startup it hands the Excel application and this
 ''' workbook to an OfficeCodeBehind instance, which handles all sheet and button events. The
