@@ -56,7 +56,7 @@ Public Class MainForm
     ''' Runs whenever the form regains focus, such as after the reset screen, so the employee and
     ''' customer list are reread each time.
     ''' </summary>
-    Private Sub MainForm_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
+    Private Sub MainForm_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus, MyBase.Activated
         ShowEmployeeName()
     End Sub
 End Class
