@@ -197,7 +197,7 @@ Public Class DetailsCollection
                     det = New Details
                     det.ProductID = CType(reader.Item(0), Integer)
                     det.Quantity = CType(reader.Item(1), Integer)
-                    det.Price = CType(reader.Item(2), Integer)
+                    det.Price = CType(reader.Item(2), Decimal)
                     Me.List.Add(det)
                End While
           Catch ex As SqlCeException

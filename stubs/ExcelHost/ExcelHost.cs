@@ -47,6 +47,7 @@ class ExcelHost : IRuntimeServiceProvider, IHostItemProvider
     List<IStartup> items;
     Queue<string> script;
     readonly HashSet<Form> answered = new HashSet<Form>();
+    readonly Dictionary<string, OLEObject> controls = new Dictionary<string, OLEObject>();
 
     Workbook Book { get { return app.ActiveWorkbook; } }
     Worksheet Active { get { return (Worksheet)Book.ActiveSheet; } }
@@ -158,8 +159,10 @@ class ExcelHost : IRuntimeServiceProvider, IHostItemProvider
         {
             var at = o.TopLeftCell;
             var box = o.Object as CheckBox;
+            var label = o.Object as System.Windows.Forms.Label;
             put(at.Row, at.Column, box != null ? (Convert.ToBoolean(box.Value) ? "[x] " : "[ ] ") + box.Caption + " {" + o.Name + "}"
-                                              : "<" + ((CommandButton)o.Object).Caption + "> {" + o.Name + "}");
+                                 : label != null ? label.Text + " {" + o.Name + "}"
+                                 : "<" + ((CommandButton)o.Object).Caption + "> {" + o.Name + "}");
         }
         foreach (var row in grid)
         {
@@ -169,7 +172,8 @@ class ExcelHost : IRuntimeServiceProvider, IHostItemProvider
     }
 
     // The workbook file: <workbook active="code"><sheet code name><cell ref comment>text</cell>
-    // <button|checkbox name ref value>caption</...><name name ref/></sheet><name name ref="tab!A1:B2"/></workbook>
+    // <button|checkbox name ref value>caption</...><label name id ref/><list name ref/><name name ref/></sheet>
+    // <name name ref="tab!A1:B2"/></workbook>. A label is a customization's control, found by its id.
     void Open(string name)
     {
         path = name;
@@ -193,6 +197,13 @@ class ExcelHost : IRuntimeServiceProvider, IHostItemProvider
                 if (box != null) { box.Caption = c.Value; box.Value = (bool?)c.Attribute("value") ?? false; }
                 else ((CommandButton)o.Object).Caption = c.Value;
             }
+            foreach (var c in e.Elements("label"))
+            {
+                var at = s.Range((string)c.Attribute("ref"));
+                var o = new OLEObject { sheet = s, Name = (string)c.Attribute("name"), ProgID = "Forms.Label.1", Left = at.Left, Top = at.Top, Width = at.Width, Height = at.Height };
+                s.ole.Add(o);
+                controls[(string)c.Attribute("id")] = o;
+            }
             if ((string)e.Attribute("code") == (string)file.Root.Attribute("active")) book.active = s;
         }
     }
@@ -202,7 +213,7 @@ class ExcelHost : IRuntimeServiceProvider, IHostItemProvider
         foreach (var e in file.Root.Elements("sheet"))
         {
             var s = Book.sheets.First(x => x.codeName == (string)e.Attribute("code"));
-            e.Elements().Where(x => x.Name != "name").Remove();
+            e.Elements().Where(x => x.Name == "cell" || x.Name == "button" || x.Name == "checkbox").Remove();
             foreach (var k in s.cells.Keys.OrderBy(k => k))
             {
                 var cell = s.Range(Worksheet.Address((int)(k >> 16), (int)(k & 0xFFFF)));
@@ -213,6 +224,7 @@ class ExcelHost : IRuntimeServiceProvider, IHostItemProvider
             }
             foreach (OLEObject o in (OLEObjects)s.OLEObjects())
             {
+                if (o.Object is System.Windows.Forms.Label) continue;
                 var at = Worksheet.Address(o.TopLeftCell.Row, o.TopLeftCell.Column);
                 var box = o.Object as CheckBox;
                 e.Add(box != null
@@ -228,8 +240,9 @@ class ExcelHost : IRuntimeServiceProvider, IHostItemProvider
     // The runtime's services: the host item provider only (no cached data).
     public object GetService(Type serviceType) { return serviceType == typeof(IHostItemProvider) ? this : null; }
 
-    // Cookies: "Application", the workbook's ("ThisWorkbook"), a sheet's code name, or a name of
-    // a sheet ("Sheet2!顧客ID") or of the workbook ("注文明細").
+    // Cookies: "Application", the workbook's ("ThisWorkbook"), a sheet's code name, a name of a
+    // sheet ("Sheet2!顧客ID") or of the workbook ("注文明細"), a list of a sheet
+    // ("Sheet2:OrderDetailListObject": its first cell), or a control's id.
     public void GetHostObject(string primaryType, string primaryCookie, out object hostObject)
     {
         if (primaryType == typeof(Excel.Application).FullName) hostObject = app;
@@ -237,12 +250,13 @@ class ExcelHost : IRuntimeServiceProvider, IHostItemProvider
         else if (primaryType == typeof(Worksheet).FullName) hostObject = Book.sheets.First(s => s.codeName == primaryCookie);
         else if (primaryType == typeof(Excel.Range).FullName)
         {
-            var p = primaryCookie.Split('!');
+            var p = primaryCookie.Split('!', ':');
             var scope = p.Length > 1 ? file.Root.Elements("sheet").First(e => (string)e.Attribute("code") == p[0]) : file.Root;
-            var reference = ((string)scope.Elements("name").First(e => (string)e.Attribute("name") == p[p.Length - 1]).Attribute("ref")).Split('!');
+            var reference = ((string)scope.Elements(primaryCookie.Contains(':') ? "list" : "name").First(e => (string)e.Attribute("name") == p[p.Length - 1]).Attribute("ref")).Split('!');
             var sheet = reference.Length > 1 ? Book.sheets.First(s => s.name == reference[0]) : Book.sheets.First(s => s.codeName == p[0]);
             hostObject = sheet.Range(reference[reference.Length - 1]);
         }
+        else if (primaryType == typeof(OLEObject).FullName) hostObject = controls[primaryCookie];
         else throw new ArgumentException("No host object " + primaryType + " " + primaryCookie);
     }
 }

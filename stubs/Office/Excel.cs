@@ -208,6 +208,8 @@ namespace Microsoft.Office.Interop.Excel
             }
         }
 
+        public object Value2 { get { return Value; } set { Value = value; } }
+
         public string Text
         {
             get
