@@ -99,6 +99,9 @@ Public Class CFxKITTests
                 orders.SelectedValue = id
                 Dim lines As DetailsCollection = CType(Find(Of DataGrid)(history, "DataGrid2").DataSource, DetailsCollection)
                 Assert.Equal({"1 2 120.5", "3 5 98"}, lines.Cast(Of Details)().Select(Function(d) d.ProductID & " " & d.Quantity & " " & d.Price))
+                Find(Of TabControl)(history, "TabControl1").SelectedIndex = 2
+                Find(Of ComboBox)(history, "lstCatalogProducts").SelectedValue = 3
+                Assert.NotNull(Find(Of PictureBox)(history, "PictureBox1").Image)
             End Using
             Assert.Equal({"SQL Server との同期が完了しました。"}, Answering(DialogResult.OK, Sub() Find(Of Button)(main, "cmdSync").PerformClick()))
             Assert.Contains(id.ToString & " Minato Foods Hanako Suzuki", EntryPoint("GetAllOrders", "", "Order", "OrderId", "CustomerName", "EmployeeName"))

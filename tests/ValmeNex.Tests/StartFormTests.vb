@@ -104,6 +104,8 @@ Public Class StartFormScreenTests
         Using form As New StockForm, dialogs As New Dialogs
             form.Show()
             Dim grid As DataGrid = Find(Of DataGrid)(form, "StockGrid")
+            Dim products As Product() = service.GetAllProducts()
+            Assert.Equal(products.Select(Function(p) p.ProductId), Enumerable.Range(0, products.Length).Select(Function(row) CInt(grid(row, 0))))
             grid.CurrentRowIndex = 1
             grid(1, 2) = 4321
             grid.CurrentRowIndex = 2

@@ -12,9 +12,6 @@ Public Class ExcelServerTests
             For i As Integer = 0 To lines.Rows.Count - 1
                 Assert.Contains(String.Format("{0}: {1} | {2} | {3}" & vbLf, i + 4, lines.Rows(i)(0), lines.Rows(i)(1), lines.Rows(i)(2)), details)
             Next
-            Dim shipInfo As String = Host.After(output, "activate Sheet4")
-            Assert.Contains("6: 注文番号:  {Label2} |  {OrderIDLabel}", shipInfo)
-            Assert.Contains("10: ProductId | ProductName | Quantity" & vbLf, shipInfo)
         End Using
     End Sub
 

@@ -1,6 +1,3 @@
-Option Strict Off
-Option Explicit On
-
 Imports System.ComponentModel
 Imports System.Web.Services
 Imports System.Web.Services.Protocols
@@ -96,8 +93,6 @@ Namespace TALTANOR_WS
     ''' <summary>
     ''' Every record type uses this same XML namespace, and it must match the service's schema, or
     ''' elements in replies are not recognised and fields stay at their defaults.
-    ''' The XML namespace must match the one the service uses. If it differs, elements are not
-    ''' matched and fields deserialize as defaults.
     ''' </summary>
     <System.SerializableAttribute()> _
     <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:fentelix:zenvorix:datamodel")> _
@@ -146,9 +141,6 @@ Namespace TALTANOR_WS
         ''' <summary>
         ''' While False, XmlSerializer leaves ProductId out of the request even if it is set, so set
         ''' both together. On a reply it is True only if the element was present.
-        ''' XmlSerializer writes ProductId only when this flag is True, and sets it True when the
-        ''' element arrives. A ProductId assigned without setting the flag is left out of the
-        ''' request.
         ''' </summary>
         <System.Xml.Serialization.XmlIgnoreAttribute()> _
         Public ProductIdSpecified As Boolean
@@ -162,8 +154,6 @@ Namespace TALTANOR_WS
         ''' <summary>
         ''' Price is sent only while this is True. Quantity has no such flag and is always written,
         ''' 0 included.
-        ''' Without this flag set to True, Price is dropped from the outgoing XML even when it is
-        ''' non-zero.
         ''' </summary>
         <System.Xml.Serialization.XmlIgnoreAttribute()> _
         Public PriceSpecified As Boolean
@@ -172,8 +162,6 @@ Namespace TALTANOR_WS
 
         ''' <summary>
         ''' SubTotal is omitted unless this is True, even when SubTotal holds a nonzero value.
-        ''' Same rule as PriceSpecified. When the reply omits SubTotal, this stays False and
-        ''' SubTotal reads 0.
         ''' </summary>
         <System.Xml.Serialization.XmlIgnoreAttribute()> _
         Public SubTotalSpecified As Boolean
@@ -188,8 +176,6 @@ Namespace TALTANOR_WS
         Public CustomerName As String
 
         ''' <summary>
-        ''' This is Decimal while OrderItem amounts are Double, so totalling items into it needs an
-        ''' explicit conversion.
         ''' TotalPrice is Decimal while the OrderItem amounts are Double. Option Strict Off lets the
         ''' conversion happen implicitly.
         ''' </summary>
@@ -214,8 +200,6 @@ Namespace TALTANOR_WS
         ''' <summary>
         ''' XmlSerializer omits a Nothing array entirely, so a missing list and an empty list may
         ''' look alike to the service.
-        ''' Order ids to bill and ship go as two separate lists. The reply's Bills and Ships arrays
-        ''' are separate lists as well.
         ''' </summary>
         Public IDsToBill() As System.Guid
 
@@ -236,8 +220,6 @@ Namespace TALTANOR_WS
         ''' <summary>
         ''' CustomerId and EmployeeId go out only when their Specified flags are True, so an Order
         ''' built without setting them carries neither ID.
-        ''' CustomerId and EmployeeId are omitted unless their flags are True, so the service cannot
-        ''' tell a missing id from an id of 0 unless the flag is checked.
         ''' </summary>
         <System.Xml.Serialization.XmlIgnoreAttribute()> _
         Public CustomerIdSpecified As Boolean
@@ -258,8 +240,6 @@ Namespace TALTANOR_WS
         ''' <summary>
         ''' ShipDate and BillDate stay out of the XML until these flags are True. OrderDate has no
         ''' flag and is always sent, as Date.MinValue if never assigned.
-        ''' OrderDate has no matching flag, so it is always serialized, even when never assigned.
-        ''' ShipDate and BillDate are sent only when these flags are True.
         ''' </summary>
         <System.Xml.Serialization.XmlIgnoreAttribute()> _
         Public ShipDateSpecified As Boolean
@@ -271,9 +251,6 @@ Namespace TALTANOR_WS
 
         ''' <summary>
         ''' Each array entry is written as an "Item" element rather than "OrderItem".
-        ''' The elements inside Items are named "Item" here. The Items arrays on Ship and Bill use
-        ''' the serializer's default element name, so the two shapes are not interchangeable on the
-        ''' wire.
         ''' </summary>
         <System.Xml.Serialization.XmlArrayItemAttribute("Item")> _
         Public Items() As OrderItem
@@ -322,7 +299,6 @@ Namespace TALTANOR_WS
         ''' <summary>
         ''' This is Friend, so only this assembly builds these args. The results array must carry
         ''' the reply at index 0.
-        ''' This is Friend, so only code in this assembly builds these arguments.
         ''' </summary>
         Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
             MyBase.New(exception, cancelled, userState)
@@ -333,8 +309,6 @@ Namespace TALTANOR_WS
             Get
                 ' This throws if the call failed (the error is wrapped) or was cancelled, so check
                 ' Error and Cancelled before reading Result.
-                ' This throws when the call failed or was cancelled. Check Error and Cancelled
-                ' before reading Result.
                 Me.RaiseExceptionIfNecessary()
                 ' The cast fails at run time if results(0) is not MasterData.
                 ' The call's return value is always the first element of results.

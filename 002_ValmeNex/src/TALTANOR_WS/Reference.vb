@@ -213,13 +213,22 @@ Namespace TALTANOR_WS
     <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:fentelix:zenvorix:datamodel")>  _
     Public Class Product
         
-        Public ProductId As Integer
+        Private _productId As Integer
         
         Private _productName As String
         
         Private _price As Double
         
         Private _stock As Integer
+        
+        Public Property ProductId() As Integer
+            Get
+                Return Me._productId
+            End Get
+            Set
+                Me._productId = value
+            End Set
+        End Property
         
         Public Property ProductName() As String
             Get
