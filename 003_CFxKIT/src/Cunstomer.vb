@@ -94,6 +94,8 @@ Public Class Cunstomer
         Catch ex As Exception
             CID = 0
         Finally
+            If Not SQLRdr Is Nothing Then SQLRdr.Close()
+            SQLCmd.Dispose()
             SQLCon.Close()
         End Try
 

@@ -32,6 +32,8 @@ Public Class Employee
             EName = ""
             EPost = ""
         Finally
+            If Not SQLRdr Is Nothing Then SQLRdr.Close()
+            SQLCmd.Dispose()
             SQLCon.Close()
         End Try
     End Sub

@@ -106,11 +106,15 @@ Partial Public Class InitForm
                 lstPost.ValueMember = "Post"
                 lstPost.DataSource = dt
                 InitPost = True
+                ' Binding selects the first post without an event the handler sees, so its names
+                ' are loaded here.
+                lstPost_SelectedIndexChanged(lstPost, EventArgs.Empty)
             Catch ex As Exception
                 MessageBox.Show(ex.ToString)
                 Close()
+                Return
             End Try
-            ' Runs after the Try whether it succeeded or not.
+            ' Runs only when every step succeeded.
             ShowSelectEmployee()
         End If
     End Sub

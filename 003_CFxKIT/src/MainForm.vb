@@ -76,7 +76,7 @@ Public Class MainForm
   Private Sub cmdSync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSync.Click
     Dim data As New SQLCEData
     Try
-      ' Replication sync runs before the RDA sync. A SQL error from either one stops the rest and
+      ' Replication sync runs before the RDA sync. An error from either one stops the rest and
       ' skips the completion message.
       data.ReplSync()
       data.RDASync()
@@ -85,6 +85,7 @@ Public Class MainForm
       Return
     Catch ex As Exception
       MessageBox.Show(ex.Message)
+      Return
     End Try
     MessageBox.Show("SQL Server との同期が完了しました。")
 

@@ -52,12 +52,13 @@ Public Class OrderManager
      End Function
 
      ''' <summary>
-     ''' Inserts the order header, then one Order Details row per line, all on one connection.
-     ''' Errors are shown to the user rather than thrown to the caller.
+     ''' Inserts the order header, then one Order Details row per line, all in one transaction on
+     ''' one connection. Errors are shown to the user rather than thrown to the caller.
      ''' </summary>
      Public Shared Sub SaveOrder(ByVal OrderInfo As Order)
           Dim data As New SQLCEData
           Dim con As SqlCeConnection = data.SubscriptionCon
+          Dim tran As SqlCeTransaction = Nothing
           Try
                Dim cmd As SqlCeCommand
                Dim reader As SqlCeDataReader
@@ -91,6 +92,9 @@ Public Class OrderManager
                seqcmd.Parameters.Add(SeqParam)
                ' The insert must run before the select, and both must run on this open connection.
                con.Open()
+               tran = con.BeginTransaction()
+               cmd.Transaction = tran
+               seqcmd.Transaction = tran
                cmd.ExecuteNonQuery()
                reader = seqcmd.ExecuteReader()
                reader.Read()
@@ -102,6 +106,7 @@ Public Class OrderManager
                     ' the header. An order with no lines leaves only the header row.
                     For Each det As Details In OrderInfo.OrderDetails
                          Dim detcmd As SqlCeCommand = con.CreateCommand()
+                         detcmd.Transaction = tran
                          ' The table name is quoted because it contains a space.
                          detcmd.CommandText = "INSERT INTO ""Order Details"" (OrderID,ProductID,Quantity,Price) VALUES (?,?,?,?)"
                          Dim param_2 As SqlCeParameter
@@ -125,13 +130,17 @@ Public Class OrderManager
                          detcmd.Parameters.Clear()
                     Next
                End If
+               tran.Commit()
           Catch ex As SqlCeException
+               If Not tran Is Nothing Then tran.Rollback()
                SQLCEData.ShowErrors(ex)
                Return
           Catch ex As Exception
+               If Not tran Is Nothing Then tran.Rollback()
                MessageBox.Show(ex.Message)
+               Return
           Finally
-               ' Runs on every path, including the early Return after a SQL error.
+               ' Runs on every path, including the early Return after an error.
                con.Close()
           End Try
           MessageBox.Show("注文が完了しました。同期を行ってください。")
@@ -164,6 +173,7 @@ Public Class Order
           ODetails = details
      End Sub
      Public Sub New(ByVal oid As Guid)
+          Me.OID = oid
           ODetails = New DetailsCollection(oid)
      End Sub
 End Class

@@ -17,8 +17,7 @@ Public Class SQLCEData
     '接続文字列
     Private Shared LocalConnString As String = "Data Source=" & LocalDatabaseFile
     'RDA
-    Private Shared InternetUrl As String = "http://dbserver.example/sqlce/sqlcesa30.dll"
-    '　＊本来は　SSL url ＊
+    Private Shared InternetUrl As String = "https://dbserver.example/sqlce/sqlcesa30.dll"
     'サーバーの接続文字列
     Private Shared SQLConnString As String = "Provider=sqloledb;data source=dbserver.example;initial catalog=ASPNETKIT;user id=sa;password=<password>;"
 
@@ -165,6 +164,8 @@ Public Class SQLCEData
             rda.Push("Employees", SQLConnString)
         Catch ex As SqlCeException
             ShowErrors(ex)
+        Finally
+            rda.Dispose()
         End Try
 
     End Sub
@@ -280,7 +281,7 @@ Public Class SQLCEData
 
         Dim cmd As SqlCeCommand = LocalConn.CreateCommand()
         Dim paramTableName As SqlCeParameter = New SqlCeParameter()
-        cmd.CommandText = "SELECT COUNT(*) FROM MSysObjects WHERE Name = ?"
+        cmd.CommandText = "SELECT COUNT(*) FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = ?"
         paramTableName.ParameterName = "@TableName"
         paramTableName.SqlDbType = SqlDbType.NVarChar
         paramTableName.Size = 128
@@ -289,7 +290,7 @@ Public Class SQLCEData
         Try
             Return cmd.ExecuteScalar().Equals(1)
         Catch ex As Exception
-            Return False
+            Throw
         Finally
             LocalConn.Close()
         End Try

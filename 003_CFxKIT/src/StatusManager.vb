@@ -46,12 +46,16 @@ Public Class StatusManager
         Try
 
             Dim status As System.Data.SqlServerCe.SqlCeCommand = Conn.CreateCommand
+            ' The one status row is replaced, so the new employee is the one StatusData reads.
+            Dim clear As SqlCeCommand = Conn.CreateCommand
+            clear.CommandText = "DELETE FROM Status"
 
             status.CommandText = "INSERT INTO Status (EmployeeID) " + _
                                   "VALUES (" + empid.ToString + " )"
 
             Conn.Open()
 
+            clear.ExecuteNonQuery()
             status.ExecuteNonQuery()
         Catch e As SqlCeException
             SQLCEData.ShowErrors(e)

@@ -56,46 +56,49 @@ Public Class Bill
         orderDetailsCommand.Parameters.Add("@orderID", OrderID)
 
         connection.Open()
+        Try
         
-        ' SingleRow reads only the first match. Every selected column, including BillDate, must be
-        ' non-null, or the typed getters below throw.
-        Dim orderReader As SqlDataReader = orderCommand.ExecuteReader(CommandBehavior.SingleRow)
-        If orderReader.Read Then
-            ' The Guid is exposed as its string form.
-            OrderID_ = orderReader.GetGuid(0).ToString()
-            OrderDate_ = orderReader.GetDateTime(1)
-            BillDate_ = orderReader.GetDateTime(2)
-            CustomerName_ = orderReader.GetString(3)
-            Address_ = orderReader.GetString(4)
-            Post_ = orderReader.GetString(5)
-            ContactName_ = orderReader.GetString(6)
-            Phone_ = orderReader.GetString(7)
-            Fax_ = orderReader.GetString(8)
-        End If
-        ' Closing this reader first is required because the connection allows only one open reader
-        ' at a time.
-        orderReader.Close()
+            ' SingleRow reads only the first match. Every selected column, including BillDate, must be
+            ' non-null, or the typed getters below throw.
+            Dim orderReader As SqlDataReader = orderCommand.ExecuteReader(CommandBehavior.SingleRow)
+            If orderReader.Read Then
+                ' The Guid is exposed as its string form.
+                OrderID_ = orderReader.GetGuid(0).ToString()
+                OrderDate_ = orderReader.GetDateTime(1)
+                BillDate_ = orderReader.GetDateTime(2)
+                CustomerName_ = orderReader.GetString(3)
+                Address_ = orderReader.GetString(4)
+                Post_ = orderReader.GetString(5)
+                ContactName_ = orderReader.GetString(6)
+                Phone_ = orderReader.GetString(7)
+                Fax_ = orderReader.GetString(8)
+            End If
+            ' Closing this reader first is required because the connection allows only one open reader
+            ' at a time.
+            orderReader.Close()
 
-        Dim detailsReader As SqlDataReader = orderDetailsCommand.ExecuteReader
-        Dim detailsRow As DataRow
-        OrderDetail_ = CreateDataTable()
+            Dim detailsReader As SqlDataReader = orderDetailsCommand.ExecuteReader
+            Dim detailsRow As DataRow
+            OrderDetail_ = CreateDataTable()
 
-        While detailsReader.Read()
-            detailsRow = OrderDetail_.NewRow()
-            detailsRow(0) = detailsReader.GetInt32(0)
-            detailsRow(1) = detailsReader.GetString(1)
-            detailsRow(2) = detailsReader.GetInt32(2)
-            detailsRow(3) = detailsReader.GetDecimal(3)
-            Dim subTotal As Decimal = detailsReader.GetDecimal(4)
-            detailsRow(4) = subTotal
-            ' The total starts at 0 and adds each line's subtotal. For example, 7.50 plus 4.00
-            ' gives 11.50.
-            TotalPrice_ += subTotal
-            OrderDetail_.Rows.Add(detailsRow)
-        End While
+            While detailsReader.Read()
+                detailsRow = OrderDetail_.NewRow()
+                detailsRow(0) = detailsReader.GetInt32(0)
+                detailsRow(1) = detailsReader.GetString(1)
+                detailsRow(2) = detailsReader.GetInt32(2)
+                detailsRow(3) = detailsReader.GetDecimal(3)
+                Dim subTotal As Decimal = detailsReader.GetDecimal(4)
+                detailsRow(4) = subTotal
+                ' The total starts at 0 and adds each line's subtotal. For example, 7.50 plus 4.00
+                ' gives 11.50.
+                TotalPrice_ += subTotal
+                OrderDetail_.Rows.Add(detailsRow)
+            End While
 
-        detailsReader.Close()
-        connection.Close()
+            detailsReader.Close()
+        Finally
+            connection.Close()
+        End Try
     End Sub
 
     Public ReadOnly Property OrderID() As String

@@ -20,10 +20,14 @@ Public Class Customers
 
             Dim dataAdapter As New SqlDataAdapter(command)
             Dim returnDataSet As New DataSet()
-            CustomersSet = New DataSet()
+            ' Filled before it is shared, so a concurrent caller never gets a set being filled.
             connection.Open()
-            dataAdapter.Fill(CustomersSet, "Customers")
-            connection.Close()
+            Try
+                dataAdapter.Fill(returnDataSet, "Customers")
+            Finally
+                connection.Close()
+            End Try
+            CustomersSet = returnDataSet
         End If
         Return CustomersSet
     End Function

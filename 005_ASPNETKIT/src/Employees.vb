@@ -16,10 +16,15 @@ Public Class Employees
             Dim command As New SqlCommand( _
             "SELECT EmployeeId, Name FROM Employees", connection)
             Dim dataAdapter As New SqlDataAdapter(command)
-            EmployeesSet = New DataSet()
+            ' Filled before it is shared, so a failed or unfinished load is never handed out.
+            Dim employeesData As New DataSet()
             connection.Open()
-            dataAdapter.Fill(EmployeesSet, "Employees")
-            connection.Close()
+            Try
+                dataAdapter.Fill(employeesData, "Employees")
+            Finally
+                connection.Close()
+            End Try
+            EmployeesSet = employeesData
         End If
         Return EmployeesSet
     End Function

@@ -21,8 +21,11 @@ Public Class OrderManager
         Dim dataAdapter As New SqlDataAdapter(command)
         Dim returnDataSet As New DataSet()
         connection.Open()
-        dataAdapter.Fill(returnDataSet, "Orders")
-        connection.Close()
+        Try
+            dataAdapter.Fill(returnDataSet, "Orders")
+        Finally
+            connection.Close()
+        End Try
         Return returnDataSet
     End Function
 
@@ -37,8 +40,11 @@ Public Class OrderManager
         Dim returnDataSet As New DataSet()
         command.Parameters.Add("@orderID", orderID)
         connection.Open()
-        dataAdapter.Fill(returnDataSet, "Order Details")
-        connection.Close()
+        Try
+            dataAdapter.Fill(returnDataSet, "Order Details")
+        Finally
+            connection.Close()
+        End Try
         Return returnDataSet
     End Function
 
@@ -51,8 +57,11 @@ Public Class OrderManager
         "UPDATE Orders SET ShipDate = GETDATE() WHERE (ShipDate IS NULL) and (OrderID = @orderID)", connection)
         command.Parameters.Add("@orderID", OrderID)
         connection.Open()
-        command.ExecuteNonQuery()
-        connection.Close()
+        Try
+            command.ExecuteNonQuery()
+        Finally
+            connection.Close()
+        End Try
     End Sub
 
     Public Sub Bill(ByVal OrderID As Guid)
@@ -64,14 +73,18 @@ Public Class OrderManager
         "UPDATE Orders SET BillDate = GETDATE() WHERE (BillDate IS NULL) and (OrderID = @orderID)", connection)
         command.Parameters.Add("@orderID", OrderID)
         connection.Open()
-        command.ExecuteNonQuery()
-        connection.Close()
+        Try
+            command.ExecuteNonQuery()
+        Finally
+            connection.Close()
+        End Try
     End Sub
 
 
     ''' <summary>
-    ''' Sends only rows in the Added state. The command builders derive their INSERT statements from
-    ''' each SELECT column list, so every column listed must exist in the typed tables.
+    ''' Sends only rows in the Added state, orders and details in one transaction. The command
+    ''' builders derive their INSERT statements from each SELECT column list, so every column listed
+    ''' must exist in the typed tables.
     ''' </summary>
     Public Sub OrderConfirm(ByVal Orders_ As Orders)
 
@@ -94,12 +107,23 @@ Public Class OrderManager
         commandBuilder1.QuoteSuffix = "]"
 
         connection.Open()
+        ' The commands the builders make take the transaction of the select commands.
+        Dim transaction As SqlTransaction = connection.BeginTransaction()
+        dataAdapter.SelectCommand.Transaction = transaction
+        dataAdapter1.SelectCommand.Transaction = transaction
 
-        ' Orders are saved before their detail rows, so each detail's OrderID refers to an order
-        ' already stored.
-        dataAdapter.Update(Orders_.Orders.Select(Nothing, Nothing, DataViewRowState.Added))
-        dataAdapter1.Update(Orders_.Order_Details.Select(Nothing, Nothing, DataViewRowState.Added))
-        connection.Close()
+        Try
+            ' Orders are saved before their detail rows, so each detail's OrderID refers to an
+            ' order already stored.
+            dataAdapter.Update(Orders_.Orders.Select(Nothing, Nothing, DataViewRowState.Added))
+            dataAdapter1.Update(Orders_.Order_Details.Select(Nothing, Nothing, DataViewRowState.Added))
+            transaction.Commit()
+        Catch
+            transaction.Rollback()
+            Throw
+        Finally
+            connection.Close()
+        End Try
 
     End Sub
 

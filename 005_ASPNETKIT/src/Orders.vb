@@ -40,7 +40,8 @@ Public Class Orders
     
     <System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Protected Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
-        MyBase.New(info, context)
+        ' The base leaves the schema to this class, which adds the typed tables below.
+        MyBase.New(info, context, false)
         ' In binary form the typed tables come back through their own serialization constructors,
         ' which already bind their columns. So only the dataset-level fields are rebound here.
         If (Me.IsBinarySerialized(info, context) = true) Then

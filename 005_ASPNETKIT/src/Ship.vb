@@ -54,39 +54,47 @@ Public Class Ship
 			"WHERE OrderID = @orderID", connection)
 		commandOrderDetail.Parameters.Add("@orderID", OrderID)
 		connection.Open()
-		' An order that is not found leaves every field at its default, Nothing strings and
-		' DateTime.MinValue dates, with no exception.
-		Dim reader As SqlDataReader = commandOrder.ExecuteReader(CommandBehavior.SingleRow)
-		If reader.Read() Then
-			' Ordinals follow the SELECT column order; GetString throws if any of these
-			' columns is NULL.
-			OrderID_ = reader.GetGuid(0).ToString()
-			OrderDate_ = reader.GetDateTime(1)
-			ShipDate_ = reader.GetDateTime(2)
-			CustomerName_ = reader.GetString(3)
-			Address_ = reader.GetString(4)
-			Post_ = reader.GetString(5)
-			ContactName_ = reader.GetString(6)
-			Phone_ = reader.GetString(7)
-			Fax_ = reader.GetString(8)
-			EmployeeOfOrder_ = reader.GetString(9)
-			EmployeeInCharge_ = reader.GetString(10)
-		End If
-		' Must close before the next ExecuteReader, because one connection allows only one
-		' open reader unless multiple active result sets are enabled.
-		reader.Close()
-		Dim readerOrderDetail As SqlDataReader = commandOrderDetail.ExecuteReader()
-		' An order with no lines still gets an empty table, never Nothing.
-		OrderDetail_ = CreateDataTable()
-		While readerOrderDetail.Read()
-			Dim row As DataRow = OrderDetail_.NewRow()
-			row(0) = readerOrderDetail.GetInt32(0)
-			row(1) = readerOrderDetail.GetString(1)
-			row(2) = readerOrderDetail.GetInt32(2)
-			OrderDetail_.Rows.Add(row)
-		End While
-		readerOrderDetail.Close()
-		connection.Close()
+		Try
+			' An order that is not found leaves every field at its default, Nothing strings and
+			' DateTime.MinValue dates, with no exception.
+			Dim reader As SqlDataReader = commandOrder.ExecuteReader(CommandBehavior.SingleRow)
+			If reader.Read() Then
+				' Ordinals follow the SELECT column order; GetString throws if any of these
+				' columns is NULL.
+				OrderID_ = reader.GetGuid(0).ToString()
+				OrderDate_ = reader.GetDateTime(1)
+				ShipDate_ = reader.GetDateTime(2)
+				CustomerName_ = reader.GetString(3)
+				Address_ = reader.GetString(4)
+				Post_ = reader.GetString(5)
+				ContactName_ = reader.GetString(6)
+				Phone_ = reader.GetString(7)
+				Fax_ = reader.GetString(8)
+				EmployeeOfOrder_ = reader.GetString(9)
+				EmployeeInCharge_ = reader.GetString(10)
+			End If
+			' Must close before the next ExecuteReader, because one connection allows only one
+			' open reader unless multiple active result sets are enabled.
+			reader.Close()
+			Dim readerOrderDetail As SqlDataReader = commandOrderDetail.ExecuteReader()
+			' An order with no lines still gets an empty table, never Nothing.
+			OrderDetail_ = CreateDataTable()
+			While readerOrderDetail.Read()
+				Dim row As DataRow = OrderDetail_.NewRow()
+				row(0) = readerOrderDetail.GetInt32(0)
+				row(1) = readerOrderDetail.GetString(1)
+				row(2) = readerOrderDetail.GetInt32(2)
+				OrderDetail_.Rows.Add(row)
+			End While
+			readerOrderDetail.Close()
+			' The total is the sum of the lines' prices, as the bill has it.
+			Dim commandTotal As New SqlCommand("SELECT SUM(Quantity * Price) FROM [Order Details] WHERE OrderID = @orderID", connection)
+			commandTotal.Parameters.Add("@orderID", OrderID)
+			Dim total As Object = commandTotal.ExecuteScalar()
+			If Not IsDBNull(total) Then TotalPrice_ = CDec(total)
+		Finally
+			connection.Close()
+		End Try
 	End Sub
 
 	Public ReadOnly Property OrderID() As String

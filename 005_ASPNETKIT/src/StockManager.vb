@@ -14,8 +14,11 @@ Public Class StockManager
 		Dim adapter As New SqlDataAdapter(command)
 		Dim dataset As New DataSet()
 		connection.Open()
-		adapter.Fill(dataset, "Products")
-		connection.Close()
+		Try
+			adapter.Fill(dataset, "Products")
+		Finally
+			connection.Close()
+		End Try
 		Return dataset
 	End Function
 
@@ -28,9 +31,12 @@ Public Class StockManager
 		Command.Parameters.Add("@count", Count)
 		Command.Parameters.Add("@productID", ProductID)
 		Connection.Open()
-		' An unknown ProductID updates no rows and raises no error.
-		Command.ExecuteNonQuery()
-		Connection.Close()
+		Try
+			' An unknown ProductID updates no rows and raises no error.
+			Command.ExecuteNonQuery()
+		Finally
+			Connection.Close()
+		End Try
 
 	End Sub
 
@@ -43,8 +49,11 @@ Public Class StockManager
 		Command.Parameters.Add("@count", count)
 		Command.Parameters.Add("@productID", ProductID)
 		Connection.Open()
-		Command.ExecuteNonQuery()
-		Connection.Close()
+		Try
+			Command.ExecuteNonQuery()
+		Finally
+			Connection.Close()
+		End Try
 	End Sub
 
 End Class

@@ -30,6 +30,8 @@ namespace ALVITRO
             using (SqlConnection conn = new SqlConnection("context connection=true"))
             {
                 conn.Open();
+                // The order, its lines and the stock changes are stored together or not at all.
+                SqlTransaction transaction = conn.BeginTransaction();
                 List<SqlParameter> parameters = new List<SqlParameter>();
                 string insertSQL = "INSERT Orders (OrderID, CustomerID, EmployeeID, OrderDate ) values (@OrderID, @CustomerID, @EmployeeID, GETDATE());";
                 // The new order identifier is generated here and not by the database, so every
@@ -70,8 +72,18 @@ namespace ALVITRO
                 //Create the command
                 System.Data.SqlClient.SqlCommand Command = new System.Data.SqlClient.SqlCommand(insertSQL, conn);
                 Command.Parameters.AddRange(parameters.ToArray());
+                Command.Transaction = transaction;
                 //Execute the command
-                Microsoft.SqlServer.Server.SqlContext.Pipe.ExecuteAndSend(Command);
+                try
+                {
+                    Microsoft.SqlServer.Server.SqlContext.Pipe.ExecuteAndSend(Command);
+                    transaction.Commit();
+                }
+                catch
+                {
+                    transaction.Rollback();
+                    throw;
+                }
             }
         }
     }

@@ -25,11 +25,14 @@ Partial Public Class ASPNETKITDataSet
         ' open the connection 
         oConn.Open()
 
-        ' the stored procedure returns the new order's value
-        Dim s As String = CStr(oCmd.ExecuteScalar)
-
-        ' close the connection 
-        oConn.Close()
+        Dim s As String
+        Try
+            ' the stored procedure returns the new order's value
+            s = CStr(oCmd.ExecuteScalar)
+        Finally
+            ' close the connection 
+            oConn.Close()
+        End Try
         ' When the procedure returns no row, CStr yields Nothing and the caller receives Nothing.
         Return s
 
@@ -63,12 +66,14 @@ Partial Public Class ASPNETKITDataSet
         ' open the connection 
         oConn.Open()
 
-        ' even though we are calling ExecuteNonQuery, we don't need a 
-        ' rows affected value
-        oCmd.ExecuteNonQuery()
-
-        ' close the connection 
-        oConn.Close()
+        Try
+            ' even though we are calling ExecuteNonQuery, we don't need a 
+            ' rows affected value
+            oCmd.ExecuteNonQuery()
+        Finally
+            ' close the connection 
+            oConn.Close()
+        End Try
 
     End Sub
 

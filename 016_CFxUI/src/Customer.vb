@@ -16,7 +16,7 @@ Public Class Customer
         Try
             ada.Fill(dtbl)
         Catch ex As Exception
-            SQLCEData.ShowErrors(CType(ex, SqlCeException))
+            SQLCEData.ShowErrors(ex)
             Return Nothing
         End Try
 

@@ -16,7 +16,7 @@ Public Class EmployeeManager
         Try
             ada.Fill(dtbl)
         Catch ex As Exception
-            SQLCEData.ShowErrors(CType(ex, SqlCeException))
+            SQLCEData.ShowErrors(ex)
             Return Nothing
         End Try
 
@@ -42,7 +42,7 @@ Public Class EmployeeManager
         Try
             ada.Fill(dtbl)
         Catch ex As Exception
-            SQLCEData.ShowErrors(CType(ex, SqlCeException))
+            SQLCEData.ShowErrors(ex)
             Return Nothing
         Finally
             ' Runs on both paths, after Fill. The returned table keeps its rows once the adapter

@@ -85,15 +85,17 @@ Partial Public Class InitForm
                 lstPost.ValueMember = "Post"
                 lstPost.DataSource = PostList
                 ' Set only after binding, so any SelectedIndexChanged raised by the binding itself
-                ' does not load names. Names load on the user's next department change.
+                ' does not load names. The names of the department that binding selects are
+                ' loaded here, and later ones on each department change.
                 InitPost = True
+                lstPost_SelectedIndexChanged(lstPost, EventArgs.Empty)
 
             Catch ex As Exception
                 MessageBox.Show(ex.ToString())
-
+                Return
             End Try
-            ' Runs even when the reset failed, so the department list may appear unbound. The
-            ' reset button is hidden and can't be pressed again.
+            ' Runs only when the reset succeeded; after a failure the reset button stays for
+            ' another try.
             ShowSelectEmployee()
         End If
     End Sub

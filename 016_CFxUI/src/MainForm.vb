@@ -38,6 +38,12 @@ Public Class MainForm
     Private Sub ShowEmployeeName()
         Dim dt As New SQLCEData
         Dim stts As StatusData = dt.GetStatus
+        ' Hidden until the current status shows an employee again, so a reset leaves none shown.
+        lblEmpNameLabel.Visible = False
+        lblEmployeeName.Visible = False
+        lstCustomers.Visible = False
+        lblCustomers.Visible = False
+        cmdOrder.Visible = False
 
         If Not stts Is Nothing Then
             ' EmpID 0 means no employee is set; customers and the order button stay hidden.

@@ -16,6 +16,8 @@ Public Class Product
         Catch e As Exception
             SQLCEData.ShowErrors(e)
             Return Nothing
+        Finally
+            da.Dispose()
         End Try
 
         Return dt

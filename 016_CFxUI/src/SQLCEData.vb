@@ -60,8 +60,9 @@ Public Class SQLCEData
     Private Shared ServerName As String = "sqlhost.example"
     Private Shared LocalDatabaseFile As String = "\Program Files\CFxKIT\CFxKIT.sdf"
     Private Shared LocalConnString As String = "Data Source=" & LocalDatabaseFile
-    Private Shared InternetUrl As String = "http://192.168.0.1/SQLCEServer/sscesa20.dll"
-    Private Shared SQLConnString As String = "Provider=sqloledb;data source=sqlhost.example;initial catalog=ASPNETKIT;user id=sa;password=;"
+    Private Shared InternetUrl As String = "https://192.168.0.1/SQLCEServer/sscesa20.dll"
+    ' The server's OLE DB connection string, with its account, comes from the appSetting SQLConnString.
+    Private Shared SQLConnString As String = System.Configuration.ConfigurationManager.AppSettings("SQLConnString")
     Private Shared PublicationName As String = "ASPNETKIT-CFxKIT"
     Private Shared SubscriptionDatabaseFile As String = "\Program Files\CFxKIT\CFxKITSales.sdf"
     Private Shared SubscriptionConnString As String = "Data Source=" & SubscriptionDatabaseFile
@@ -123,6 +124,8 @@ Public Class SQLCEData
             Return st
         End If
 
+        dr.Close()
+        LocalConn.Close()  '閉じる
         Return Nothing
 
     End Function
@@ -256,8 +259,10 @@ Public Class SQLCEData
         Dim cmd As SqlCeCommand = LocalConn.CreateCommand()
 
         Try
-            ' The marker is positional, so the parameter name plays no part in binding. Each call
-            ' adds a new row.
+            ' The one status row is replaced, so the new employee is the one GetStatus reads.
+            cmd.CommandText = "DELETE FROM Status"
+            cmd.ExecuteNonQuery()
+            ' The marker is positional, so the parameter name plays no part in binding.
             cmd.CommandText = "INSERT INTO Status (EmployeeID) VALUES (? )"
             Dim param As SqlCeParameter = New SqlCeParameter
             param.ParameterName = "@EmployeeID"
@@ -300,27 +305,32 @@ Public Class SQLCEData
         End If
         Dim cmd As SqlCeCommand = LocalConn.CreateCommand()
         Dim param As SqlCeParameter = New SqlCeParameter
-        cmd.CommandText = "SELECT COUNT(*) FROM MSysObjects WHERE Name = ?"
+        cmd.CommandText = "SELECT COUNT(*) FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = ?"
         param.ParameterName = "@TableName"
         param.SqlDbType = SqlDbType.NVarChar
         param.Size = 128
         param.Value = table
         cmd.Parameters.Add(param)
         Try
-            ' True only when the count is exactly 1. Any error gives False.
+            ' True only when the count is exactly 1. An error goes on to the caller.
             DoesTableExist = _
                 cmd.ExecuteScalar().Equals(1)
         Catch e As Exception
-            DoesTableExist = False
+            Throw
         Finally
             LocalConn.Close()  '閉じる
         End Try
 
     End Function
-    Public Shared Sub ShowErrors(ByVal e As SqlCeException)
+    Public Shared Sub ShowErrors(ByVal e As Exception)
         Dim i As String
         Dim j As Integer
-        Dim errorCollection As SqlCeErrorCollection = e.Errors
+        ' Any other exception has no error collection, so its message is shown.
+        If Not TypeOf e Is SqlCeException Then
+            MessageBox.Show(e.Message)
+            Return
+        End If
+        Dim errorCollection As SqlCeErrorCollection = CType(e, SqlCeException).Errors
         Dim bld As New StringBuilder()
         Dim sce As SqlCeError
 

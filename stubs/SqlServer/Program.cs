@@ -1,7 +1,8 @@
 // Stand-in for SQL Server: a TDS endpoint on 127.0.0.1 for Mono's System.Data.SqlClient, serving the
 // one database ASPNETKIT from a SQLite file (Mono.Data.Sqlite). Any SQL login is accepted (user and
 // password are not checked; integrated security is not). The code's SQL runs as SQLite takes it, with
-// GETDATE() and NEWID() added; the stored procedures are the SQL CLR procedures of ALVITRO.dll.
+// GETDATE() and NEWID() added and foreign keys enforced; the stored procedures are the SQL CLR
+// procedures of ALVITRO.dll.
 //   mono SqlServer.exe [port, 1433] [database file, ASPNETKIT.db beside the exe] [script, ASPNETKIT.sql beside the exe]
 // A database file that does not exist yet is created from the script.
 using System;
@@ -49,6 +50,7 @@ namespace SqlServer
             bool create = !File.Exists(file);
             Db = new SqliteConnection("Data Source=" + file);
             Db.Open();
+            using (var c = new SqliteCommand("PRAGMA foreign_keys = ON", Db)) c.ExecuteNonQuery();
             if (create)
                 try { using (var c = new SqliteCommand(File.ReadAllText(script), Db)) c.ExecuteNonQuery(); }
                 catch { Db.Close(); File.Delete(file); throw; }

@@ -1,7 +1,8 @@
 // Stand-in for SQL Server (see Program.cs): one client connection speaking TDS 7.2. It answers
 // PRELOGIN (no encryption), LOGIN7, SQL batches, RPC requests (sp_executesql and the CLR stored
-// procedures) and attention, with result sets, row counts, errors and, in browse mode (the key
-// information that SqlCommandBuilder asks for), base table and key columns.
+// procedures), attention and transaction manager requests, with result sets, row counts, errors and,
+// in browse mode (the key information that SqlCommandBuilder asks for), base table and key columns.
+// A session's transaction runs on the shared database; other sessions wait until it ends.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -13,6 +14,7 @@ using System.Net.Sockets;
 using System.Reflection;
 using System.Text;
 using System.Text.RegularExpressions;
+using System.Threading;
 using System.Xml;
 using Mono.Data.Sqlite;
 
@@ -27,6 +29,8 @@ namespace SqlServer
     class Session
     {
         static readonly object Lock = new object();
+        static Session Owner;
+        static long Descriptor;
         // Japanese_CI_AS (LCID 0x0411, code page 932): the collation of every character column.
         static readonly byte[] Collation = { 0x11, 0x04, 0xD0, 0x00, 0x00 };
         static readonly Encoding Ansi = Encoding.GetEncoding(932);
@@ -57,6 +61,7 @@ namespace SqlServer
                     lock (Lock)
                         try
                         {
+                            while (Owner != null && Owner != this) Monitor.Wait(Lock);
                             switch (type)
                             {
                                 case 0x12: PreLogin(); break;
@@ -64,6 +69,7 @@ namespace SqlServer
                                 case 0x01: Batch(m); break;
                                 case 0x03: Rpc(m); break;
                                 case 0x06: Done(0xFD, 0x20, 0, 0); break;
+                                case 0x0E: Transaction(m); break;
                                 default: throw new SqlError(50000, "Unsupported request type " + type);
                             }
                         }
@@ -72,7 +78,11 @@ namespace SqlServer
                 }
             }
             catch (Exception) { } // the client has gone
-            finally { client.Close(); }
+            finally
+            {
+                lock (Lock) if (Owner == this) End("ROLLBACK");
+                client.Close();
+            }
         }
 
         byte[] Receive(out int type)
@@ -169,6 +179,35 @@ namespace SqlServer
                 Done(0xFD, 0, 0, 0);
             }
             catch (Exception e) { Error(e); Done(0xFD, 2, 0, 0); }
+        }
+
+        // Begin (5), commit (7) or roll back (8) a transaction, with the ENVCHANGE that tells the
+        // client its descriptor.
+        void Transaction(byte[] m)
+        {
+            int request = BitConverter.ToUInt16(m, BitConverter.ToInt32(m, 0));
+            if (request == 5)
+            {
+                using (var c = new SqliteCommand("BEGIN", Program.Db)) c.ExecuteNonQuery();
+                Owner = this;
+                long id = ++Descriptor;
+                Token(0xE3, b => { b.Write((byte)8); b.Write((byte)8); b.Write(id); b.Write((byte)0); });
+            }
+            else if (request == 7 || request == 8)
+            {
+                if (Owner != this) throw new SqlError(3902, "The transaction request has no corresponding BEGIN TRANSACTION.");
+                End(request == 7 ? "COMMIT" : "ROLLBACK");
+                Token(0xE3, b => { b.Write((byte)(request == 7 ? 9 : 10)); b.Write((byte)0); b.Write((byte)8); b.Write(Descriptor); });
+            }
+            else throw new SqlError(50000, "Unsupported transaction request " + request);
+            Done(0xFD, 0, 0, 0);
+        }
+
+        void End(string sql)
+        {
+            Owner = null;
+            Monitor.PulseAll(Lock);
+            using (var c = new SqliteCommand(sql, Program.Db)) c.ExecuteNonQuery();
         }
 
         void Rpc(byte[] m)

@@ -3,13 +3,15 @@
 // (run with MONO_IOMAP=all for their backslashes). Remote data access and merge replication reach
 // the server through the appSetting "SqlCeServer" (a SqlClient connection string to 127.0.0.1), not
 // through the URLs, server names or OLE DB strings the code passes. A publication's tables are
-// named by the appSetting "Publication.<name>" (semicolon separated).
+// named by the appSetting "Publication.<name>" (semicolon separated). The INFORMATION_SCHEMA views are
+// temporary views named INFORMATION_SCHEMA_<view>, which commands name as INFORMATION_SCHEMA.<view>.
 using System.Collections.Generic;
 using System.Configuration;
 using System.Data.Common;
 using System.Data.SqlClient;
 using System.IO;
 using System.Linq;
+using System.Text.RegularExpressions;
 using Mono.Data.Sqlite;
 
 namespace System.Data.SqlServerCe
@@ -60,11 +62,12 @@ namespace System.Data.SqlServerCe
         public void Open() => SqlCeException.Wrap(() =>
         {
             Lite.Open();
-            Exec(Lite, "CREATE TEMP VIEW MSysObjects AS SELECT name AS Name FROM main.sqlite_master WHERE type = 'table'");
+            Exec(Lite, "CREATE TEMP VIEW INFORMATION_SCHEMA_TABLES AS SELECT name AS TABLE_NAME, 'TABLE' AS TABLE_TYPE FROM main.sqlite_master WHERE type = 'table'");
             return 0;
         });
         public void Close() => Lite.Close();
         public SqlCeCommand CreateCommand() => new SqlCeCommand { Connection = this };
+        public SqlCeTransaction BeginTransaction() => SqlCeException.Wrap(() => { Exec(Lite, "BEGIN"); return new SqlCeTransaction { Connection = this }; });
         internal static void Exec(SqliteConnection c, string sql, params object[] args)
         {
             using (var cmd = new SqliteCommand(sql, c))
@@ -92,22 +95,31 @@ namespace System.Data.SqlServerCe
 
     public class SqlCeParameterCollection : List<SqlCeParameter> { }
 
+    public class SqlCeTransaction
+    {
+        internal SqlCeConnection Connection;
+        public void Commit() => SqlCeException.Wrap(() => { SqlCeConnection.Exec(Connection.Lite, "COMMIT"); return 0; });
+        public void Rollback() => SqlCeException.Wrap(() => { SqlCeConnection.Exec(Connection.Lite, "ROLLBACK"); return 0; });
+    }
+
     public class SqlCeCommand
     {
         public string CommandText;
         public SqlCeConnection Connection;
+        public SqlCeTransaction Transaction;
         public SqlCeParameterCollection Parameters = new SqlCeParameterCollection();
         public SqlCeParameter CreateParameter() => new SqlCeParameter();
         // The ? markers are positional: parameters bind in the order they were added.
         SqliteCommand Lite()
         {
-            var c = new SqliteCommand(CommandText, Connection.Lite);
+            var c = new SqliteCommand(Regex.Replace(CommandText, @"\bINFORMATION_SCHEMA\.(\w+)", "INFORMATION_SCHEMA_$1", RegexOptions.IgnoreCase), Connection.Lite);
             foreach (var p in Parameters) c.Parameters.Add(new SqliteParameter { Value = p.Value ?? DBNull.Value });
             return c;
         }
         public int ExecuteNonQuery() => SqlCeException.Wrap(() => Lite().ExecuteNonQuery());
         public SqlCeDataReader ExecuteReader(CommandBehavior b = CommandBehavior.Default) =>
             SqlCeException.Wrap(() => new SqlCeDataReader(Lite().ExecuteReader(b)));
+        public void Dispose() { }
         public object ExecuteScalar()
         {
             var r = ExecuteReader();
@@ -123,6 +135,7 @@ namespace System.Data.SqlServerCe
         // SQLite gives untyped integers (COUNT(*)) as 64-bit; SQL Server Compact gives int.
         public object this[int i] => r.GetValue(i) is long l && l <= int.MaxValue && l >= int.MinValue ? (int)l : r.GetValue(i);
         public bool IsDBNull(int i) => r.IsDBNull(i);
+        public void Close() => r.Close();
         internal int FieldCount => r.FieldCount;
         internal string GetName(int i) => r.GetName(i);
         internal Type GetFieldType(int i) => r.GetFieldType(i) == typeof(long) ? typeof(int) : r.GetFieldType(i);
@@ -162,8 +175,9 @@ namespace System.Data.SqlServerCe
         });
     }
 
-    // What RDA and replication share: copying server rows into a local table, and sending the rows
-    // inserted locally since then (recorded by a trigger in __Tracking) back to the server.
+    // What RDA and replication share: copying server rows into a local table with their primary
+    // key, and sending the rows inserted locally since then (recorded by a trigger in __Tracking)
+    // back to the server.
     static class Remote
     {
         internal static T Run<T>(string localCs, Func<SqliteConnection, SqlConnection, T> f) => SqlCeException.Wrap(() =>
@@ -179,11 +193,13 @@ namespace System.Data.SqlServerCe
 
         internal static void Download(SqliteConnection l, SqlConnection s, string table, string sql, bool track)
         {
-            using (var r = new SqlCommand(sql, s).ExecuteReader())
+            using (var r = new SqlCommand(sql, s).ExecuteReader(CommandBehavior.KeyInfo))
             {
                 var cols = Enumerable.Range(0, r.FieldCount).ToArray();
+                var keys = r.GetSchemaTable().Rows.Cast<DataRow>().Where(k => true.Equals(k["IsKey"])).Select(k => $"[{k["ColumnName"]}]").ToList();
                 SqlCeConnection.Exec(l, "BEGIN");
-                SqlCeConnection.Exec(l, $"CREATE TABLE [{table}] (" + string.Join(",", cols.Select(i => $"[{r.GetName(i)}] {r.GetDataTypeName(i)}")) + ")");
+                SqlCeConnection.Exec(l, $"CREATE TABLE [{table}] (" + string.Join(",", cols.Select(i => $"[{r.GetName(i)}] {r.GetDataTypeName(i)}"))
+                    + (keys.Count > 0 ? ", PRIMARY KEY (" + string.Join(",", keys) + ")" : "") + ")");
                 var ins = new SqliteCommand($"INSERT INTO [{table}] VALUES (" + string.Join(",", cols.Select(i => "?")) + ")", l);
                 foreach (var i in cols) ins.Parameters.Add(new SqliteParameter());
                 while (r.Read())

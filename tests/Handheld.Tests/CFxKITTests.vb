@@ -36,6 +36,9 @@ Public Class CFxKITTests
             Dim posts As ComboBox = Find(Of ComboBox)(form, "lstPost")
             Assert.True(posts.Visible)
             Assert.Equal({"Accounting", "Sales", "Shipping"}, CType(posts.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Post"))).OrderBy(Function(p) p))
+            ' The post that binding selects has its names listed at once.
+            Assert.True(Find(Of ComboBox)(form, "lstName").Visible)
+            Assert.Equal(CType(New EmployeeManager().GetEmployeeList(posts.Text), DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Name"))), CType(Find(Of ComboBox)(form, "lstName").DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Name"))))
         End Using
         Assert.Equal("Jiro Tanaka", New Employee(3).Name)
         Assert.True(New SQLCEData().DoesTableExist("Status"))
@@ -107,6 +110,27 @@ Public Class CFxKITTests
             Assert.Contains(id.ToString & " Minato Foods Hanako Suzuki", EntryPoint("GetAllOrders", "", "Order", "OrderId", "CustomerName", "EmployeeName"))
             Assert.Equal({"1 2 120.5", "3 5 98"}, EntryPoint("GetOrderDetails", "<orderID xmlns=""urn:fentelix:zenvorix:services"">" & id.ToString & "</orderID>", "OrderItem", "ProductId", "Quantity", "Price").OrderBy(Function(s) s))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnOrderWithAProductTwiceIsNotSaved()
+        Initialise(2)
+        Dim before As Integer = OrderManager.GetOrderHistory(3).Rows.Count
+        Using main As New MainForm
+            main.Show()
+            Raise(main, "MainForm_Activated")
+            Find(Of ComboBox)(main, "lstCustomers").SelectedValue = 3
+            Find(Of Button)(main, "cmdOrder").PerformClick()
+            Using order As OrderForm = Application.OpenForms.OfType(Of OrderForm)().Single()
+                Find(Of ComboBox)(order, "lstProducts").SelectedValue = 1
+                Find(Of NumericUpDown)(order, "intQty").Value = 2
+                Find(Of Button)(order, "btnAdd").PerformClick()
+                Find(Of Button)(order, "btnAdd").PerformClick()
+                Dim shown As List(Of String) = Answering(DialogResult.OK, Sub() Find(Of Button)(order, "btnOrder").PerformClick())
+                Assert.StartsWith(vbCr & " Error Code: ", Assert.Single(shown))
+            End Using
+        End Using
+        Assert.Equal(before, OrderManager.GetOrderHistory(3).Rows.Count)
     End Sub
 
     <Fact>

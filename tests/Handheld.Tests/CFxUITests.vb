@@ -35,6 +35,9 @@ Public Class CFxUITests
             Dim posts As ComboBox = Find(Of ComboBox)(form, "lstPost")
             Assert.True(posts.Visible)
             Assert.Equal({"Accounting", "Sales", "Shipping"}, CType(posts.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Post"))).OrderBy(Function(p) p))
+            ' The department that binding selects has its names listed at once.
+            Assert.True(Find(Of ComboBox)(form, "lstName").Visible)
+            Assert.Equal(New EmployeeManager().GetEmployeeList(posts.Text).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Name"))), CType(Find(Of ComboBox)(form, "lstName").DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Name"))))
         End Using
         Assert.Equal("Jiro Tanaka", New Employee(3).Name)
         ' No status row yet: GetStatus gives Nothing (and zeros only when it cannot read the table).
@@ -68,6 +71,15 @@ Public Class CFxUITests
             Dim customers As ComboBox = Find(Of ComboBox)(main, "lstCustomers")
             Assert.True(customers.Visible)
             Assert.Equal({"Sakura Trading", "Minato Foods", "Kita Stores"}, CType(customers.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("CustomerName"))))
+            ' Another employee chosen takes the place of the first; a reset leaves none.
+            Call New SQLCEData().SetEmployee(4)
+            Raise(main, "MainForm_GotFocus")
+            Assert.Equal("Accounting  Keiko Sato", Find(Of Label)(main, "lblEmployeeName").Text)
+            Call New SQLCEData().CreateStateTable()
+            Raise(main, "MainForm_GotFocus")
+            Assert.False(Find(Of Label)(main, "lblEmployeeName").Visible)
+            Assert.False(customers.Visible)
+            Assert.False(Find(Of Button)(main, "cmdOrder").Visible)
         End Using
     End Sub
 

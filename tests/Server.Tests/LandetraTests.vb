@@ -16,11 +16,11 @@ Public Class LandetraTests
         settings("ASPNETKITConnectionString") = "Data Source=127.0.0.1," & StandIns.SqlPort & ";Initial Catalog=ASPNETKIT;User ID=sa;Password=ASPNETKIT"
     End Sub
 
-    Private Shared Function CreateOrder(ByVal quantity As Integer) As String
+    Private Shared Function CreateOrder(ByVal quantity As Integer, Optional ByVal second As Integer = 5) As String
         Dim doc As New Xml.XmlDocument
         doc.LoadXml("<NewOrder><CustomerID>2</CustomerID><EmployeeID>2</EmployeeID>" & _
             "<OrderItem ProductID=""1"" Quantity=""" & quantity & """ Price=""120.5"" />" & _
-            "<OrderItem ProductID=""5"" Quantity=""1"" Price=""420"" /></NewOrder>")
+            "<OrderItem ProductID=""" & second & """ Quantity=""1"" Price=""420"" /></NewOrder>")
         Return New ASPNETKITDataSet().CreateNewOrder(doc)
     End Function
 
@@ -51,6 +51,11 @@ Public Class LandetraTests
         Assert.Equal(4 * 120.5D + 420D, CDec(lines.Compute("SUM(小計)", Nothing)))
         Assert.Equal(stock - 4, New ProductsTableAdapter().GetData().FindBy商品ID(1).在庫)
         Assert.True(New OrderInfoTableAdapter().GetData().FindByオーダーID(New Guid(id)).Is出荷日Null)
+        ' A product on two lines fails the second line: nothing of the order is kept.
+        Dim orders As Integer = New OrderInfoTableAdapter().GetData().Count
+        Assert.ThrowsAny(Of Data.SqlClient.SqlException)(Function() CreateOrder(4, 1))
+        Assert.Equal(orders, New OrderInfoTableAdapter().GetData().Count)
+        Assert.Equal(stock - 4, New ProductsTableAdapter().GetData().FindBy商品ID(1).在庫)
     End Sub
 
     <Fact>

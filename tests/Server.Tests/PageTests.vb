@@ -69,6 +69,7 @@ Public Class PageTests
         Post("__EVENTTARGET", "OrderGrid", "__EVENTARGUMENT", "Ship$" & after.IndexOf(order))
         Assert.Contains(order, page)
         Assert.Matches("<td>1</td><td>[^<]*</td><td>3</td>", page)
+        Assert.Contains("<td>TotalPrice</td><td>361.5", page)
 
         Start("Billing")
         Post("__EVENTTARGET", "OrderGrid", "__EVENTARGUMENT", "Bill$" & after.IndexOf(order))

@@ -28,6 +28,11 @@ Public Class EntryPointTests
         Dim listed As Order = service.GetAllOrders().Single(Function(o) o.OrderId = order.OrderId)
         Assert.False(listed.ShipDateSpecified)
         Assert.Equal({1, 2}, service.GetOrderDetails(order.OrderId).Select(Function(i) i.ProductId).OrderBy(Function(i) i))
+        ' A line of a product that does not exist fails after the order row: nothing is kept.
+        Dim unknown As New Order With {.OrderId = Guid.NewGuid, .CustomerId = order.CustomerId, .CustomerIdSpecified = True, .EmployeeId = order.EmployeeId, _
+            .EmployeeIdSpecified = True, .OrderDate = Date.Now, .Items = {New OrderItem With {.ProductId = 99, .ProductIdSpecified = True, .Quantity = 1}}}
+        Assert.Throws(Of Web.Services.Protocols.SoapException)(Sub() service.OrderConfirm(unknown))
+        Assert.DoesNotContain(service.GetAllOrders(), Function(o) o.OrderId = unknown.OrderId)
     End Sub
 
     <Fact>

@@ -191,7 +191,9 @@ Namespace ASPNETKITDataSetTableAdapters
             Me.Adapter.DeleteCommand.Parameters(2).Value = CType(Original_単価,Decimal)
             Me.Adapter.DeleteCommand.Parameters(3).Value = CType(Original_在庫,Integer)
             Dim previousConnectionState As System.Data.ConnectionState = Me.Adapter.DeleteCommand.Connection.State
-            Me.Adapter.DeleteCommand.Connection.Open
+            If (previousConnectionState = System.Data.ConnectionState.Closed) Then
+                Me.Adapter.DeleteCommand.Connection.Open
+            End If
             Dim returnValue As Integer
             Try 
                 returnValue = Me.Adapter.DeleteCommand.ExecuteNonQuery
@@ -215,7 +217,9 @@ Namespace ASPNETKITDataSetTableAdapters
             Me.Adapter.InsertCommand.Parameters(3).Value = CType(在庫,Integer)
             Me.Adapter.InsertCommand.Parameters(4).Value = CType(ProductId,Integer)
             Dim previousConnectionState As System.Data.ConnectionState = Me.Adapter.InsertCommand.Connection.State
-            Me.Adapter.InsertCommand.Connection.Open
+            If (previousConnectionState = System.Data.ConnectionState.Closed) Then
+                Me.Adapter.InsertCommand.Connection.Open
+            End If
             Dim returnValue As Integer
             Try 
                 returnValue = Me.Adapter.InsertCommand.ExecuteNonQuery
@@ -247,7 +251,9 @@ Namespace ASPNETKITDataSetTableAdapters
             Me.Adapter.UpdateCommand.Parameters(7).Value = CType(Original_在庫,Integer)
             Me.Adapter.UpdateCommand.Parameters(8).Value = CType(ProductId,Integer)
             Dim previousConnectionState As System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
-            Me.Adapter.UpdateCommand.Connection.Open
+            If (previousConnectionState = System.Data.ConnectionState.Closed) Then
+                Me.Adapter.UpdateCommand.Connection.Open
+            End If
             Dim returnValue As Integer
             Try 
                 returnValue = Me.Adapter.UpdateCommand.ExecuteNonQuery
@@ -435,7 +441,9 @@ Namespace ASPNETKITDataSetTableAdapters
                 Me.Adapter.DeleteCommand.Parameters(2).Value = CType(Original_Name,String)
             End If
             Dim previousConnectionState As System.Data.ConnectionState = Me.Adapter.DeleteCommand.Connection.State
-            Me.Adapter.DeleteCommand.Connection.Open
+            If (previousConnectionState = System.Data.ConnectionState.Closed) Then
+                Me.Adapter.DeleteCommand.Connection.Open
+            End If
             Dim returnValue As Integer
             Try 
                 returnValue = Me.Adapter.DeleteCommand.ExecuteNonQuery
@@ -456,7 +464,9 @@ Namespace ASPNETKITDataSetTableAdapters
                 Me.Adapter.InsertCommand.Parameters(1).Value = CType(Name,String)
             End If
             Dim previousConnectionState As System.Data.ConnectionState = Me.Adapter.InsertCommand.Connection.State
-            Me.Adapter.InsertCommand.Connection.Open
+            If (previousConnectionState = System.Data.ConnectionState.Closed) Then
+                Me.Adapter.InsertCommand.Connection.Open
+            End If
             Dim returnValue As Integer
             Try 
                 returnValue = Me.Adapter.InsertCommand.ExecuteNonQuery
@@ -485,7 +495,9 @@ Namespace ASPNETKITDataSetTableAdapters
                 Me.Adapter.UpdateCommand.Parameters(4).Value = CType(Original_Name,String)
             End If
             Dim previousConnectionState As System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
-            Me.Adapter.UpdateCommand.Connection.Open
+            If (previousConnectionState = System.Data.ConnectionState.Closed) Then
+                Me.Adapter.UpdateCommand.Connection.Open
+            End If
             Dim returnValue As Integer
             Try 
                 returnValue = Me.Adapter.UpdateCommand.ExecuteNonQuery

@@ -294,7 +294,9 @@ Namespace ASPNETKITDataSetTableAdapters
                 Me.Adapter.DeleteCommand.Parameters(16).Value = CType(Original_EMail,String)
             End If
             Dim previousConnectionState As System.Data.ConnectionState = Me.Adapter.DeleteCommand.Connection.State
-            Me.Adapter.DeleteCommand.Connection.Open
+            If (previousConnectionState = System.Data.ConnectionState.Closed) Then
+                Me.Adapter.DeleteCommand.Connection.Open
+            End If
             Try 
                 Dim returnValue As Integer = Me.Adapter.DeleteCommand.ExecuteNonQuery
                 Return returnValue
@@ -407,7 +409,9 @@ Namespace ASPNETKITDataSetTableAdapters
                 Me.Adapter.UpdateCommand.Parameters(25).Value = CType(Original_EMail,String)
             End If
             Dim previousConnectionState As System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
-            Me.Adapter.UpdateCommand.Connection.Open
+            If (previousConnectionState = System.Data.ConnectionState.Closed) Then
+                Me.Adapter.UpdateCommand.Connection.Open
+            End If
             Try 
                 Dim returnValue As Integer = Me.Adapter.UpdateCommand.ExecuteNonQuery
                 Return returnValue

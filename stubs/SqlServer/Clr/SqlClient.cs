@@ -16,13 +16,25 @@ namespace System.Data.SqlClient
                 throw new InvalidOperationException("The context connection is only available inside the SQL Server stand-in.");
         }
 
+        public SqlTransaction BeginTransaction() { return new SqlTransaction("BEGIN TRANSACTION"); }
+
         public void Dispose() { }
+    }
+
+    // A local transaction of the procedure's session on the stand-in's database.
+    public class SqlTransaction
+    {
+        internal SqlTransaction(string begin) { Run(begin); }
+        public void Commit() { Run("COMMIT TRANSACTION"); }
+        public void Rollback() { Run("ROLLBACK TRANSACTION"); }
+        static void Run(string sql) { Microsoft.SqlServer.Server.SqlContext.Host(sql, new string[0], new object[0]); }
     }
 
     public class SqlCommand
     {
         public SqlCommand(string commandText, SqlConnection connection) { CommandText = commandText; }
         public string CommandText { get; set; }
+        public SqlTransaction Transaction { get; set; }
         public List<SqlParameter> Parameters { get; } = new List<SqlParameter>();
     }
 
