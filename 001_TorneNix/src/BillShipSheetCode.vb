@@ -83,7 +83,7 @@ Public Class BillShipSheetCode
                 sheet.Cells(i + 2, 4) = orders(i).OrderDate
 
                 If (orders(i).BillDateSpecified) Then
-                    sheet.Cells(i + 2, 5) = orders(i).BillDate.ToString("yyyy/MM/dd hh:mm")
+                    sheet.Cells(i + 2, 5) = orders(i).BillDate.ToString("yyyy/MM/dd HH:mm")
                 Else
                     Dim billCell As Excel.Range = CType(sheet.Cells(i + 2, 5), Excel.Range)
                     ' The name "B" plus the row number is how CallBillAndShipWebService finds this

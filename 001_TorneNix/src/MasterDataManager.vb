@@ -29,6 +29,7 @@ Public Class MasterDataManager
         Me.callback = callback
         Dim isoStore As IsolatedStorageFile = IsolatedStorageFile.GetUserStoreForDomain()
         Dim dataNames() As String = isoStore.GetFileNames(namePattern)
+        isoStore.Dispose()
         Dim dataName As String
         If dataNames.Length <= 0 Then
             Return BeginGetMasterDataFromWebService(sheet)
@@ -74,10 +75,10 @@ Public Class MasterDataManager
             Dim webservice As TALTANOR_WS.TALTANOR_WebService = values(1)
 
             Dim master As TALTANOR_WS.MasterData = webservice.EndGetAllMasterData(ar)
-            ' The cache is written before the callback runs. If writing fails, the callback is
-            ' not called and the error is shown instead.
-            CacheMasterData(master)
+            ' The sheet gets the data before the cache is written, so a cache that can't be written
+            ' only shows its error.
             callback.BeginInvoke(master, sheet, AddressOf DummyCallback, callback)
+            CacheMasterData(master)
         Catch ex As Net.WebException
             MessageBox.Show("Webサービスに接続できませんでした。" & ex.Message)
             ThisApplication.Cursor = Excel.XlMousePointer.xlDefault
@@ -97,8 +98,11 @@ Public Class MasterDataManager
         Dim dataName As String = "intellinet." & Date.Now.ToString(dateFormat) & ".fentelix.xml"
         Dim fStream As New IsolatedStorageFileStream(dataName, System.IO.FileMode.CreateNew)
         Dim xmlSerializer As New XmlSerializer(GetType(TALTANOR_WS.MasterData))
-        xmlSerializer.Serialize(fStream, master)
-        fStream.Close()
+        Try
+            xmlSerializer.Serialize(fStream, master)
+        Finally
+            fStream.Close()
+        End Try
     End Sub
 
     Private Sub DummyCallback(ByVal ar As IAsyncResult)

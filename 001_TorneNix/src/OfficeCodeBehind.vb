@@ -58,11 +58,11 @@ Public Class OfficeCodeBehind
 
     Private Sub ThisWorkbook_Open() Handles ThisWorkbook.Open
 
-        ' Only buttons on the sheet active at open are found. The others stay Nothing, and their
-        ' clicks are not handled.
-        GoOrderButton = CType(FindControl("GoOrderButton"), CommandButton)
-        GoBillShipButton = CType(FindControl("GoBillShipButton"), CommandButton)
-        GoStockButton = CType(FindControl("GoStockButton"), CommandButton)
+        ' The buttons sit on the menu sheet, whichever sheet is active at open.
+        Dim menu As Excel.Worksheet = CType(ThisWorkbook.Sheets("メニュー"), Excel.Worksheet)
+        GoOrderButton = CType(FindControl("GoOrderButton", menu), CommandButton)
+        GoBillShipButton = CType(FindControl("GoBillShipButton", menu), CommandButton)
+        GoStockButton = CType(FindControl("GoStockButton", menu), CommandButton)
 
     End Sub
 
@@ -81,7 +81,9 @@ Public Class OfficeCodeBehind
     Private Sub ThisWorkbook_SheetActivate(ByVal Sh As Object) Handles ThisWorkbook.SheetActivate
 
         'シートがアクティベートされた時に、呼ばれる。
-        Dim sheet As Excel.Worksheet = CType(Sh, Excel.Worksheet)
+        ' A chart sheet is no worksheet and has nothing to load.
+        Dim sheet As Excel.Worksheet = TryCast(Sh, Excel.Worksheet)
+        If sheet Is Nothing Then Return
 
         ' Cases match the tab names exactly. Other sheets are ignored.
         Select Case sheet.Name
@@ -108,9 +110,9 @@ Public Class OfficeCodeBehind
     End Sub
 
     Private Sub ThisApplication_WorkbookBeforeSave(ByVal Wb As Microsoft.Office.Interop.Excel.Workbook, ByVal SaveAsUI As Boolean, ByRef Cancel As Boolean) Handles ThisApplication.WorkbookBeforeSave
-        ' Runs the same cleanup as on close, so loaded stock rows are cleared before saving.
-        ' Cancel is passed through unchanged.
-        Me.ThisWorkbook_BeforeClose(Cancel)
+        ' Runs the same cleanup as on close when this workbook is saved, so loaded stock rows are
+        ' cleared before saving. Cancel is passed through unchanged.
+        If Wb.Name = ThisWorkbook.Name Then Me.ThisWorkbook_BeforeClose(Cancel)
     End Sub
 
     '請求書画面への遷移ボタン

@@ -112,7 +112,8 @@ Public Class StockMaintenance
 
     '在庫変更時、コメントを追加
     Private Sub StockSheet_Change(ByVal Target As Excel.Range) Handles stockSheet.Change
-        If Target.Column = 4 Then
+        ' A cell edited again keeps the note it has.
+        If Target.Column = 4 AndAlso Target.Comment Is Nothing Then
             Target.AddComment("更新済み")
         End If
     End Sub
@@ -151,6 +152,7 @@ Public Class StockMaintenance
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Return
         End Try
 
         Dim ws As New TALTANOR_WebService()

@@ -79,6 +79,7 @@ Public NotInheritable Class ThisWorkbook
     <System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)> _
     Public Overrides Sub OnShutdown()
+        Me.ActionsPane.Dispose()
         MyBase.OnShutdown()
     End Sub
 

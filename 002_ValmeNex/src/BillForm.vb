@@ -205,11 +205,16 @@ Public Class BillForm
             End If
 
             ' 注文明細
-            Dim details As TALTANOR_WS.OrderItem() = service.GetOrderDetails(.OrderId)
-            ' The table style's MappingName is "OrderItem[]", the type name of this array, so
-            ' its three columns apply only while the source is an OrderItem array.
-            Me.OrderDetail.DataSource = details
-            service.Dispose()
+            Try
+                Dim details As TALTANOR_WS.OrderItem() = service.GetOrderDetails(.OrderId)
+                ' The table style's MappingName is "OrderItem[]", the type name of this array, so
+                ' its three columns apply only while the source is an OrderItem array.
+                Me.OrderDetail.DataSource = details
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            Finally
+                service.Dispose()
+            End Try
 
             ' 請求ボタンを Enable にする
             Me.billing.Enabled = Not .BillDateSpecified
@@ -515,11 +520,11 @@ Public Class BillForm
     Private Sub DrawStringRight(ByRef g As Graphics, ByVal s As String, ByVal drawFont As Font, ByVal y As Integer, ByVal leftBounds As Integer)
 
         ' Places s so that it ends at leftBounds, with x = leftBounds - measured width. The
-        ' size is measured once for the whole string. The multiline branch runs only when a
+        ' size is measured once for the whole string, in the font it is drawn with. The multiline branch runs only when a
         ' vbCr appears after the first character, and the strings passed in this form contain
         ' no vbCr.
         Dim stringSize As SizeF
-        stringSize = g.MeasureString(s, Me.Font)  ' The size of the string
+        stringSize = g.MeasureString(s, drawFont)  ' The size of the string
         ' Single line is easy
         If s.IndexOf(vbCr) > 0 Then
             Dim stringCollection() As String

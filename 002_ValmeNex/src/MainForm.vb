@@ -188,6 +188,8 @@ Public Class MainForm
 
     '出荷指示書印刷ボタン
     Private Sub ShipPrintButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShipPrintButton.Click
+        ' With no order selected, as after a search that finds none, there is nothing to print.
+        If OrdersListBox.SelectedIndex = -1 Then Exit Sub
         Dim pd As New PrintDialog
         pd.Document = PrintDocument1
         If DialogResult.OK = pd.ShowDialog Then

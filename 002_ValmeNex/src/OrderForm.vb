@@ -178,18 +178,19 @@ Try
             counter += 1
         Next
     End With
-    Dim ws As TALTANOR_WebService = New TALTANOR_WebService()
+    Using ws As TALTANOR_WebService = New TALTANOR_WebService()
     ws.OrderConfirm(myOrder)
-    ' The tree is rebuilt from fresh product data so the displayed stock reflects the order just
-    ' confirmed.
-    Dim myProducts() As Product = ws.GetAllProducts()
-    SetupProducts(myProducts)
     OrderGrid.DataSource = Nothing
-    ' The lines are cleared only after OrderConfirm returns. If the call throws, the list stays
+    ' The lines are cleared as soon as OrderConfirm returns. If the call throws, the list stays
     ' intact so the user can try again.
     _orderLines.Clear()
     btnOrder.Enabled = False
     clear.Enabled = False
+    ' The tree is rebuilt from fresh product data so the displayed stock reflects the order just
+    ' confirmed.
+    Dim myProducts() As Product = ws.GetAllProducts()
+    SetupProducts(myProducts)
+    End Using
     ClearForm()
     StatusBar1.Text = "発注が完了しました。"
     MessageBox.Show("注文が完了しました。" & ControlChars.CrLf & "注文番号 : " & _
@@ -215,13 +216,13 @@ Else
     txtStock.Text = CStr(p.Stock)
     txtPrice.Text = CStr(p.Price)
     txtQuantity.Minimum = 1
-    ' The quantity is capped at the product's stock. If the stock is 0, NumericUpDown also lowers
-    ' Minimum to 0.
-    txtQuantity.Maximum = p.Stock
+    ' The quantity is capped at the product's stock, and Maximum stays at least the Minimum of 1.
+    txtQuantity.Maximum = Math.Max(p.Stock, 1)
     productImage.Image = Image.FromStream(System.Reflection.Assembly. _
         GetExecutingAssembly.GetManifestResourceStream _
         ("ValmeNex." + p.ProductId.ToString + ".bmp"))
-    addOrder.Enabled = True
+    ' A product out of stock can't be ordered.
+    addOrder.Enabled = p.Stock > 0
 End If
 
 End Sub

@@ -108,8 +108,13 @@ Partial Public Class ShipForm
                     Me.txtShipDate.Text = ""
                 End If
                 ' Each selection makes a separate service call for the items.
-                Me.OrderDetail.DataSource = taltanorWs.GetOrderDetails(.OrderId)
-                taltanorWs.Dispose()
+                Try
+                    Me.OrderDetail.DataSource = taltanorWs.GetOrderDetails(.OrderId)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                Finally
+                    taltanorWs.Dispose()
+                End Try
                 ' Shipped orders keep the button disabled, so the same order cannot be shipped
                 ' twice from this form.
                 Me.shipping.Enabled = Not o.ShipDateSpecified

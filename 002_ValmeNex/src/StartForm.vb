@@ -36,6 +36,7 @@ Public Class StartForm
         ' the child activates.
         AddHandler childForm.Activated, AddressOf Me.childForm_Activated
         childForm.ShowDialog()
+        childForm.Dispose()
     End Sub
 
     Private Sub btnShip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShip.Click
@@ -44,6 +45,7 @@ Public Class StartForm
         Me.Cursor = Cursors.WaitCursor
         AddHandler childForm.Activated, AddressOf Me.childForm_Activated
         childForm.ShowDialog()
+        childForm.Dispose()
     End Sub
 
     Private Sub btnBill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBill.Click
@@ -52,6 +54,7 @@ Public Class StartForm
         Me.Cursor = Cursors.WaitCursor
         AddHandler childForm.Activated, AddressOf Me.childForm_Activated
         childForm.ShowDialog()
+        childForm.Dispose()
     End Sub
 
     Private Sub btnStock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStock.Click
@@ -60,6 +63,7 @@ Public Class StartForm
         Dim childForm As New StockForm()
         AddHandler childForm.Activated, AddressOf Me.childForm_Activated
         childForm.ShowDialog()
+        childForm.Dispose()
     End Sub
 
     Private Sub childForm_Activated(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -37,6 +37,8 @@ Public Class StockForm
             updateStock.Enabled = False
             clear.Enabled = False
             cm = CType(Me.BindingContext(_products), CurrencyManager)
+            ' The row selected at load gets its baseline now, as later rows do when entered.
+            If cm.Count > 0 Then cm_PositionChanged(cm, EventArgs.Empty)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally

@@ -178,7 +178,7 @@ class ExcelHost : IRuntimeServiceProvider, IHostItemProvider
     {
         path = name;
         file = XDocument.Load(name);
-        var book = new Workbook(app, Path.GetDirectoryName(name));
+        var book = new Workbook(app, Path.GetDirectoryName(name), Path.GetFileName(name));
         foreach (var e in file.Root.Elements("sheet"))
         {
             var s = new Worksheet(book, (string)e.Attribute("code"), (string)e.Attribute("name"));

@@ -34,22 +34,23 @@ namespace Microsoft.Office.Interop.Excel
     public class Workbook
     {
         internal Application app;
-        internal string path;
+        internal string path, name;
         internal List<Worksheet> sheets;
         internal Worksheet active;
 
         protected Workbook() { }
-        internal Workbook(Application a, string path) { app = a; this.path = path; sheets = new List<Worksheet>(); a.ActiveWorkbook = this; }
+        internal Workbook(Application a, string path, string name) { app = a; this.path = path; this.name = name; sheets = new List<Worksheet>(); a.ActiveWorkbook = this; }
 
         // A host item takes over the workbook that the host opened (see Microsoft.Office.Tools.Excel).
         internal void Adopt(Workbook w)
         {
-            app = w.app; path = w.path; sheets = w.sheets; active = w.active;
+            app = w.app; path = w.path; name = w.name; sheets = w.sheets; active = w.active;
             foreach (var s in sheets) s.book = this;
             if (app.ActiveWorkbook == w) app.ActiveWorkbook = this;
         }
 
         public string Path { get { return path; } }
+        public string Name { get { return name; } }
         public object ActiveSheet { get { return active; } }
         public Sheets Sheets { get { return new Sheets(this); } }
         public event WorkbookEvents_OpenEventHandler Open;

@@ -59,6 +59,7 @@ namespace Microsoft.Office.Tools
         public ActionsPane(IHostItemProvider hostItemProvider, IRuntimeServiceProvider runtimeServiceProvider, string primaryCookie, object container, string identifier) { }
         public void BeginInit() { }
         public void EndInit() { }
+        public void Dispose() { }
     }
 }
 

@@ -38,6 +38,21 @@ Friend Module Forms
         Return CType(form.Controls.Find(name, True)(0), T)
     End Function
 
+    ''' <summary>
+    ''' Runs the action with the EntryPoint service (appSetting WebServiceUrl, which each proxy reads
+    ''' when it is made) on a port where nothing listens.
+    ''' </summary>
+    Sub Unreachable(ByVal action As Action)
+        Dim settings As Specialized.NameValueCollection = Configuration.ConfigurationSettings.AppSettings
+        Dim url As String = settings("WebServiceUrl")
+        settings("WebServiceUrl") = "http://127.0.0.1:1/TALTANOR_WS/EntryPoint.asmx"
+        Try
+            action()
+        Finally
+            settings("WebServiceUrl") = url
+        End Try
+    End Sub
+
     ''' <summary>The PrintDocument that a form prints from.</summary>
     Function PrintDocumentOf(ByVal form As Form) As Drawing.Printing.PrintDocument
         Return CType(form.GetType().GetProperty("PrintDocument1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Drawing.Printing.PrintDocument)

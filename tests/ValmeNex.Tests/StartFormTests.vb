@@ -47,9 +47,19 @@ Public Class StartFormScreenTests
 
     <Fact>
     Public Sub OrderFormRefusesADuplicateLineAndConfirmsTheOrder()
+        Dim outOfStock As Product = service.GetAllProducts()(1)
+        Dim stock As Integer = outOfStock.Stock
+        outOfStock.Stock = 0
+        service.SetProductsStock({outOfStock})
         Using form As New OrderForm, dialogs As New Dialogs
             form.Show()
             Dim tree As TreeView = Find(Of TreeView)(form, "productTree")
+            ' A product out of stock can't be added, and the form clears as for any other.
+            tree.SelectedNode = tree.Nodes(0).Nodes(1)
+            Assert.False(Find(Of Button)(form, "addOrder").Enabled)
+            tree.SelectedNode = tree.Nodes(0)
+            outOfStock.Stock = stock
+            service.SetProductsStock({outOfStock})
             tree.SelectedNode = tree.Nodes(0).Nodes(3)
             Find(Of NumericUpDown)(form, "txtQuantity").Value = 2
             Find(Of Button)(form, "addOrder").PerformClick()
@@ -80,6 +90,9 @@ Public Class StartFormScreenTests
             Assert.Equal(1, pages)
             Assert.Contains(id.ToString, tree.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
             Assert.True(service.GetAllOrders().Single(Function(o) o.OrderId = id).ShipDateSpecified)
+            ' The details of an order selected while the service can't be reached: the error is shown.
+            Unreachable(Sub() tree.SelectedNode = tree.Nodes(1).Nodes(0))
+            Assert.Equal(2, dialogs.Seen.Count)
         End Using
     End Sub
 
@@ -96,6 +109,9 @@ Public Class StartFormScreenTests
             Assert.IsType(Of PrintPreviewDialog)(dialogs.Seen.Single())
             Assert.Equal(1, pages)
             Assert.True(service.GetAllOrders().Single(Function(o) o.OrderId = id).BillDateSpecified)
+            ' The details of an order selected while the service can't be reached: the error is shown.
+            Unreachable(Sub() tree.SelectedNode = tree.Nodes(0).Nodes(0))
+            Assert.Equal(2, dialogs.Seen.Count)
         End Using
     End Sub
 
@@ -106,7 +122,10 @@ Public Class StartFormScreenTests
             Dim grid As DataGrid = Find(Of DataGrid)(form, "StockGrid")
             Dim products As Product() = service.GetAllProducts()
             Assert.Equal(products.Select(Function(p) p.ProductId), Enumerable.Range(0, products.Length).Select(Function(row) CInt(grid(row, 0))))
+            ' An edit of the row selected at load is noticed on leaving it.
+            grid(0, 2) = products(0).Stock + 1
             grid.CurrentRowIndex = 1
+            Assert.True(Find(Of Button)(form, "updateStock").Enabled)
             grid(1, 2) = 4321
             grid.CurrentRowIndex = 2
             Find(Of Button)(form, "updateStock").PerformClick()

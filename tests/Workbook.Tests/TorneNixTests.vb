@@ -29,8 +29,9 @@ Public Class TorneNixTests
     Public Sub StockSheetMarksTheEditedStockAndSavesIt()
         Dim stock As Integer = New Random().Next(100, 10000)
         Using book As New Host(Bin, "TorneNix")
-            Dim output As String = book.Play("activate 在庫メンテナンス", "type D3 " & stock, "click UpdateStock", "close")
+            Dim output As String = book.Play("activate 在庫メンテナンス", "type D3 " & stock - 1, "type D3 " & stock, "click UpdateStock", "close")
             Assert.Contains("3: 2 | Rice Crackers | 250 | " & stock & " #更新済み", Host.After(output, "type D3 " & stock))
+            Assert.DoesNotContain("error", Host.After(output, "type D3 " & stock))
             Assert.Contains("3: 2 | Rice Crackers | 250 | " & stock & vbLf, Host.After(output, "click UpdateStock"))
             Assert.Equal(stock, CInt(Host.Query("SELECT Stock FROM Products WHERE ProductID = @id", 2).Rows(0)(0)))
         End Using
@@ -62,7 +63,9 @@ Public Class TorneNixTests
     <Fact>
     Public Sub MenuButtonsSwitchSheets()
         Using book As New Host(Bin, "TorneNix")
-            Dim output As String = book.Play("click GoOrderButton", "activate メニュー", "click GoStockButton", "activate メニュー", "click GoBillShipButton", "close")
+            ' Saved with another sheet active, the workbook opens on that sheet.
+            book.Play("activate 在庫メンテナンス", "save", "close")
+            Dim output As String = book.Play("activate メニュー", "click GoOrderButton", "activate メニュー", "click GoStockButton", "activate メニュー", "click GoBillShipButton", "close")
             Assert.StartsWith("> click GoOrderButton" & vbLf & "[注文フォーム]", Host.After(output, "click GoOrderButton"))
             Assert.StartsWith("> click GoStockButton" & vbLf & "[在庫メンテナンス]", Host.After(output, "click GoStockButton"))
             Assert.StartsWith("> click GoBillShipButton" & vbLf & "[請求書・出庫指示書]", Host.After(output, "click GoBillShipButton"))
