@@ -520,9 +520,9 @@ Public Class BillForm
     Private Sub DrawStringRight(ByRef g As Graphics, ByVal s As String, ByVal drawFont As Font, ByVal y As Integer, ByVal leftBounds As Integer)
 
         ' Places s so that it ends at leftBounds, with x = leftBounds - measured width. The
-        ' size is measured once for the whole string, in the font it is drawn with. The multiline branch runs only when a
-        ' vbCr appears after the first character, and the strings passed in this form contain
-        ' no vbCr.
+        ' size is measured once for the whole string, in the font it is drawn with. The multiline
+        ' branch runs only when a vbCr appears after the first character, and the strings passed
+        ' in this form contain no vbCr.
         Dim stringSize As SizeF
         stringSize = g.MeasureString(s, drawFont)  ' The size of the string
         ' Single line is easy
