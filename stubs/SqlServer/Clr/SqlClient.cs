@@ -16,7 +16,7 @@ namespace System.Data.SqlClient
                 throw new InvalidOperationException("The context connection is only available inside the SQL Server stand-in.");
         }
 
-        public SqlTransaction BeginTransaction() { return new SqlTransaction("BEGIN TRANSACTION"); }
+        public SqlTransaction BeginTransaction() { return new SqlTransaction(); }
 
         public void Dispose() { }
     }
@@ -24,7 +24,7 @@ namespace System.Data.SqlClient
     // A local transaction of the procedure's session on the stand-in's database.
     public class SqlTransaction
     {
-        internal SqlTransaction(string begin) { Run(begin); }
+        internal SqlTransaction() { Run("BEGIN TRANSACTION"); }
         public void Commit() { Run("COMMIT TRANSACTION"); }
         public void Rollback() { Run("ROLLBACK TRANSACTION"); }
         static void Run(string sql) { Microsoft.SqlServer.Server.SqlContext.Host(sql, new string[0], new object[0]); }
