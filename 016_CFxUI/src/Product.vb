@@ -18,6 +18,8 @@ Public Class Product
             Return Nothing
         Finally
             da.Dispose()
+            db.LocalCon.Dispose()
+            db.SubscriptionCon.Dispose()
         End Try
 
         Return dt

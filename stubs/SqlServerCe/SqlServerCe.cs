@@ -66,6 +66,7 @@ namespace System.Data.SqlServerCe
             return 0;
         });
         public void Close() => Lite.Close();
+        public void Dispose() => Lite.Dispose();
         public SqlCeCommand CreateCommand() => new SqlCeCommand { Connection = this };
         public SqlCeTransaction BeginTransaction() => SqlCeException.Wrap(() => { Exec(Lite, "BEGIN"); return new SqlCeTransaction { Connection = this }; });
         internal static void Exec(SqliteConnection c, string sql, params object[] args)
