@@ -3,7 +3,7 @@ Imports TorneNix.TALTANOR_WS
 <Collection("StandIns")>
 Public Class TorneNixTests
 
-    Private Const Bin As String = "001_TorneNix/src/bin/Debug/net48"
+    Private Const Bin As String = "TorneNix/src/bin/Debug/net48"
 
     <Fact>
     Public Sub OrderSheetLoadsMasterDataFromTheServiceThenFromTheCacheAndConfirmsAnOrder()
