@@ -17,7 +17,7 @@ Public Class StandIns
     Public Sub New()
         Dim database As String = Path.Combine(Path.GetTempPath(), "ASPNETKIT-" & Guid.NewGuid.ToString & ".db")
         Start(SqlPort, "stubs/SqlServer/bin/Debug/net48/SqlServer.exe", SqlPort & " " & database)
-        Start(WebPort, "stubs/WebHost/bin/Debug/net48/WebHost.exe", """" & Path.Combine(Root, "005_ASPNETKIT/TALTANOR_WS") & """ " & WebPort)
+        Start(WebPort, "stubs/WebHost/bin/Debug/net48/WebHost.exe", """" & Path.Combine(Root, "ASPNETKIT/TALTANOR_WS") & """ " & WebPort)
     End Sub
 
     Public Shared Function Url(ByVal page As String) As String
