@@ -1,5 +1,5 @@
 // Stand-in for the in-process System.Data.SqlClient types that a SQL CLR procedure uses inside SQL
-// Server ("context connection=true"). Compiled into the procedure's assembly (010_ALVITRO), where
+// Server ("context connection=true"). Compiled into the procedure's assembly (ALVITRO), where
 // they take the place of System.Data's; the command runs through SqlContext.Pipe on the SQL Server
 // stand-in's own database.
 using System.Collections.Generic;

@@ -1,5 +1,5 @@
 // Stand-in for SqlContext and SqlPipe (Microsoft.SqlServer.Server) of SQL Server's CLR host.
-// Compiled into the procedure's assembly (010_ALVITRO). The SQL Server stand-in sets Host on the
+// Compiled into the procedure's assembly (ALVITRO). The SQL Server stand-in sets Host on the
 // thread that runs the procedure; ExecuteAndSend runs the command on the stand-in's database and
 // sends its results to the client that called the procedure.
 using System;
