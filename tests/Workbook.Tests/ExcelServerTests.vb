@@ -3,7 +3,7 @@ Public Class ExcelServerTests
 
     <Fact>
     Public Sub SheetsShowTheShipInformationOfTheOrder()
-        Using book As New Host("011_ExcelServer/src/bin/Debug/net48", "ExcelServer")
+        Using book As New Host("ExcelServer/src/bin/Debug/net48", "ExcelServer")
             Dim output As String = book.Play("activate Sheet4", "close")
             Dim details As String = Host.After(output, "open")
             Assert.Contains("3: ProductId | ProductName | Quantity" & vbLf, details)
