@@ -132,7 +132,7 @@ Public Class BillShipSheetCode
         ' The ticks are read before SheetActivate reloads the sheet, because the reload deletes
         ' the check boxes.
         Dim bAndS As TALTANOR_WS.BillAndShipReturn = CallBillAndShipWebService()
-        SheetActivate(DirectCast(mainClass.ThisWorkbook, Excel.Workbook).ActiveSheet)
+        SheetActivate(mainClass.ThisWorkbook.ActiveSheet)
         ' bAndS is Nothing when nothing was ticked or the call failed. Both threads build from
         ' this one result.
         Dim builder As New DocumentBuilder(mainClass, bAndS)
