@@ -1,4 +1,4 @@
-Imports TargetExcel = Microsoft.Office.Interop.Excel
+Imports Excel = Microsoft.Office.Interop.Excel
 
 Public Partial Class Sheet4
 
