@@ -8,7 +8,7 @@ Public Class StartPage
     Inherits Page
 
     Protected Sub Go(ByVal sender As Object, ByVal e As CommandEventArgs)
-        CallByName(New Controller, CStr(e.CommandName), CallType.Method)
+        CallByName(New Controller, e.CommandName, CallType.Method)
     End Sub
 
 End Class
