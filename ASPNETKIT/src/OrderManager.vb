@@ -96,27 +96,27 @@ Public Class OrderManager
         Dim dataAdapter As New SqlDataAdapter(command)
         Dim commandBuilder As New SqlCommandBuilder(dataAdapter)
         
-        Dim dataAdapter1 As New SqlDataAdapter( _
+        Dim detailsAdapter As New SqlDataAdapter( _
             New SqlCommand( _
         "SELECT OrderID, ProductID, Quantity, Price FROM [Order Details]", connection))
-        Dim commandBuilder1 As New SqlCommandBuilder(dataAdapter1)
+        Dim detailsCommandBuilder As New SqlCommandBuilder(detailsAdapter)
 
         ' The brackets let the generated commands quote the table name [Order Details], which
         ' contains a space.
-        commandBuilder1.QuotePrefix = "["
-        commandBuilder1.QuoteSuffix = "]"
+        detailsCommandBuilder.QuotePrefix = "["
+        detailsCommandBuilder.QuoteSuffix = "]"
 
         connection.Open()
         ' The commands the builders make take the transaction of the select commands.
         Dim transaction As SqlTransaction = connection.BeginTransaction()
         dataAdapter.SelectCommand.Transaction = transaction
-        dataAdapter1.SelectCommand.Transaction = transaction
+        detailsAdapter.SelectCommand.Transaction = transaction
 
         Try
             ' Orders are saved before their detail rows, so each detail's OrderID refers to an
             ' order already stored.
             dataAdapter.Update(Orders_.Orders.Select(Nothing, Nothing, DataViewRowState.Added))
-            dataAdapter1.Update(Orders_.Order_Details.Select(Nothing, Nothing, DataViewRowState.Added))
+            detailsAdapter.Update(Orders_.Order_Details.Select(Nothing, Nothing, DataViewRowState.Added))
             transaction.Commit()
         Catch
             transaction.Rollback()
