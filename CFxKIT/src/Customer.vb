@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Read-only customer record, filled once by the constructor from the local Customers table.
 ''' </summary>
-Public Class Cunstomer
+Public Class Customer
     Private CID As Integer
     Private CName As String
     Private CContactName As String
@@ -28,7 +28,7 @@ Public Class Cunstomer
             Return CContactName
         End Get
     End Property
-    Public ReadOnly Property Titile() As String
+    Public ReadOnly Property Title() As String
         Get
             Return CTitle
         End Get
