@@ -14,7 +14,7 @@ Public Class OrderForm
     End Sub
 
     Dim Details As New DetailsCollection
-    Dim flag1 As Boolean = False
+    Dim CatalogBound As Boolean = False
 
     Private Sub Order_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim S As New StatusData()
@@ -41,7 +41,7 @@ Public Class OrderForm
         txtPrice.DataBindings.Add(New Binding("Text", DT, "Price"))
     End Sub
 
-    Private Sub lstProdunts_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstProducts.SelectedIndexChanged
+    Private Sub lstProducts_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstProducts.SelectedIndexChanged
         txtStock.Visible = True
         txtStockNum.Visible = True
         txtQty.Visible = True
@@ -76,7 +76,7 @@ Public Class OrderForm
     End Sub
 
     Private Sub lstCatalogProducts_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstCatalogProducts.SelectedIndexChanged
-        If flag1 = True Then
+        If CatalogBound = True Then
             PictureBox1.Image = Nothing
             ' The resource name is "Image" plus the ProductId, e.g. 3 gives "Image3"; a missing
             ' image leaves the box empty.
@@ -115,7 +115,7 @@ Public Class OrderForm
                 lstCatalogProducts.ValueMember = "ProductId"
                 ' Set after ValueMember so selection events raised while binding skip image
                 ' loading until SelectedValue is a ProductId.
-                flag1 = True
+                CatalogBound = True
                 lstCatalogProducts.DisplayMember = "ProductName"
                 ' This runs every time the catalog tab is selected, so the old Text bindings are
                 ' cleared before new ones are added.
