@@ -11,14 +11,12 @@ Public Class OrderManager
      ''' lines. Nothing is written until SaveOrder runs.
      ''' </summary>
      Public Shared Function CreateOrder(ByVal stat As StatusData, ByVal details As DetailsCollection) As Order
-          Dim neworder As New Order(stat.CustomerID, stat.EmployeeID, details)
-          Return neworder
+          Return New Order(stat.CustomerID, stat.EmployeeID, details)
      End Function
 
      Public Shared Function GetOrder(ByVal oid As System.Guid) As Order
           ' Only the line items are read from the database by this constructor.
-          Dim neworder As New Order(oid)
-          Return neworder
+          Return New Order(oid)
      End Function
 
      ''' <summary>
@@ -39,11 +37,9 @@ Public Class OrderManager
           cidParam.DbType = DbType.Int32
           cidParam.Value = cid
           da.SelectCommand.Parameters.Add(cidParam)
-          Dim ds As New DataTable("OrderHistory")
-          Dim dt As DataTable
+          Dim dt As New DataTable("OrderHistory")
           Try
-               da.Fill(ds)
-               dt = ds
+               da.Fill(dt)
           Catch ex As SqlCeException
                SQLCEData.ShowErrors(ex)
                Return Nothing
