@@ -15,7 +15,7 @@ Partial Class OrderForm
     Friend WithEvents btnOrder As System.Windows.Forms.Button
     Friend WithEvents btnAdd As System.Windows.Forms.Button
 
-    Friend WithEvents lstProdunts As System.Windows.Forms.ComboBox
+    Friend WithEvents lstProducts As System.Windows.Forms.ComboBox
     Friend WithEvents txtProducts As System.Windows.Forms.Label
     Friend WithEvents DataGrid1 As System.Windows.Forms.DataGrid
     Friend WithEvents txtStock As System.Windows.Forms.Label
@@ -33,7 +33,7 @@ Partial Class OrderForm
         Me.intQty = New System.Windows.Forms.NumericUpDown
         Me.btnOrder = New System.Windows.Forms.Button
         Me.btnAdd = New System.Windows.Forms.Button
-        Me.lstProdunts = New System.Windows.Forms.ComboBox
+        Me.lstProducts = New System.Windows.Forms.ComboBox
         Me.txtProducts = New System.Windows.Forms.Label
         Me.TabPage2 = New System.Windows.Forms.TabPage
         '
@@ -60,7 +60,7 @@ Partial Class OrderForm
         Me.TabPage1.Controls.Add(Me.intQty)
         Me.TabPage1.Controls.Add(Me.btnOrder)
         Me.TabPage1.Controls.Add(Me.btnAdd)
-        Me.TabPage1.Controls.Add(Me.lstProdunts)
+        Me.TabPage1.Controls.Add(Me.lstProducts)
         Me.TabPage1.Controls.Add(Me.txtProducts)
         Me.TabPage1.Controls.Add(Me.txtQty)
         Me.TabPage1.Location = New System.Drawing.Point(4, 4)
@@ -114,12 +114,12 @@ Partial Class OrderForm
         Me.btnAdd.Text = "追加"
         Me.btnAdd.Visible = False
         '
-        'lstProdunts
+        'lstProducts
         '
-        Me.lstProdunts.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Bold)
-        Me.lstProdunts.Location = New System.Drawing.Point(56, 3)
-        Me.lstProdunts.Size = New System.Drawing.Size(168, 23)
-        Me.lstProdunts.Visible = False
+        Me.lstProducts.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Bold)
+        Me.lstProducts.Location = New System.Drawing.Point(56, 3)
+        Me.lstProducts.Size = New System.Drawing.Size(168, 23)
+        Me.lstProducts.Visible = False
         '
         'txtProducts
         '

@@ -24,15 +24,15 @@ Public Class OrderForm
         ' appears.
         Call BindingSetup()
         txtProducts.Visible = True
-        lstProdunts.Visible = True
+        lstProducts.Visible = True
     End Sub
 
     Private Sub BindingSetup()
         Dim p As New Product
         Dim dt As DataTable = p.GetProducts
-        lstProdunts.DataSource = dt
-        lstProdunts.ValueMember = "ProductId"
-        lstProdunts.DisplayMember = "ProductName"
+        lstProducts.DataSource = dt
+        lstProducts.ValueMember = "ProductId"
+        lstProducts.DisplayMember = "ProductName"
 
         ' The label is bound to the same table as the list, so the stock shown follows the
         ' selected product.
@@ -40,7 +40,7 @@ Public Class OrderForm
 
     End Sub
 
-    Private Sub lstProdunts_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstProdunts.SelectedIndexChanged
+    Private Sub lstProducts_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstProducts.SelectedIndexChanged
 
         txtStock.Visible = True
         txtStockNum.Visible = True

@@ -88,7 +88,7 @@ Public Class CFxUITests
         Initialise(2)
         Using order As New OrderForm
             order.Show()
-            Dim products As ComboBox = Find(Of ComboBox)(order, "lstProdunts")
+            Dim products As ComboBox = Find(Of ComboBox)(order, "lstProducts")
             Assert.True(products.Visible)
             Assert.Equal(EntryPoint("GetAllProducts", "", "Product", "ProductName"), CType(products.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ProductName"))))
         End Using
