@@ -138,13 +138,13 @@ Public Class SQLCEData
 
 'RDA処理
     Public Sub RDAInitDB()
-        Dim db As SqlCeEngine
+        Dim eng As SqlCeEngine
 
         ' A missing file gets a new empty database. Otherwise Employees is dropped so the next
         ' pull can create it again.
         If Not File.Exists(LocalDatabaseFile) Then
-            db = New SqlCeEngine(LocalConnString)
-            db.CreateDatabase()
+            eng = New SqlCeEngine(LocalConnString)
+            eng.CreateDatabase()
         Else
             Try
                 If LocalConn.State = ConnectionState.Closed Then
@@ -177,27 +177,27 @@ Public Class SQLCEData
     End Sub
 
     Public Sub ReplDb()
-        Dim r As New SqlCeReplication
+        Dim rep As New SqlCeReplication
 
         '*** 配布情報
-        r.InternetUrl = InternetUrl
+        rep.InternetUrl = InternetUrl
         '*** (パブ)サーバ情報
-        r.Publisher = ServerName
-        r.PublisherNetwork = NetworkType.TcpIpSockets
-        r.PublisherAddress = "192.168.0.1"
-        r.PublisherDatabase = "ASPNETKIT"
-        r.Publication = PublicationName
+        rep.Publisher = ServerName
+        rep.PublisherNetwork = NetworkType.TcpIpSockets
+        rep.PublisherAddress = "192.168.0.1"
+        rep.PublisherDatabase = "ASPNETKIT"
+        rep.Publication = PublicationName
         '*** (配布)サーバ情報
-        r.Distributor = ServerName
-        r.DistributorNetwork = NetworkType.TcpIpSockets
-        r.DistributorAddress = "192.168.0.1"
-        r.SubscriberConnectionString = SubscriptionConnString
-        r.Subscriber = "ASPNETKITSubscribe"
+        rep.Distributor = ServerName
+        rep.DistributorNetwork = NetworkType.TcpIpSockets
+        rep.DistributorAddress = "192.168.0.1"
+        rep.SubscriberConnectionString = SubscriptionConnString
+        rep.Subscriber = "ASPNETKITSubscribe"
         '*** OLEDBでSQL Serverに接続するためのセキュリティ情報
-        r.PublisherSecurityMode = SecurityType.NTAuthentication
-        r.DistributorSecurityMode = SecurityType.NTAuthentication
+        rep.PublisherSecurityMode = SecurityType.NTAuthentication
+        rep.DistributorSecurityMode = SecurityType.NTAuthentication
         '*** その他オプション
-        r.ExchangeType = ExchangeType.BiDirectional
+        rep.ExchangeType = ExchangeType.BiDirectional
 
         Try
             ' The subscription database is deleted first because CreateDatabase builds a new file.
@@ -206,16 +206,16 @@ Public Class SQLCEData
                 File.Delete(SubscriptionDatabaseFile)
             End If
 
-            r.AddSubscription(AddOption.CreateDatabase)
+            rep.AddSubscription(AddOption.CreateDatabase)
             ' The first synchronization downloads the publication into the new database.
             ' BiDirectional sends later changes both ways.
-            r.Synchronize()
+            rep.Synchronize()
 
         Catch e As Exception
             ShowErrors(e)
             Exit Sub
         Finally
-            r.Dispose()
+            rep.Dispose()
         End Try
     End Sub
 
@@ -323,8 +323,8 @@ Public Class SQLCEData
 
     End Function
     Public Shared Sub ShowErrors(ByVal e As Exception)
-        Dim i As String
-        Dim j As Integer
+        Dim errPar As String
+        Dim numPar As Integer
         ' Any other exception has no error collection, so its message is shown.
         If Not TypeOf e Is SqlCeException Then
             MessageBox.Show(e.Message)
@@ -345,18 +345,18 @@ Public Class SQLCEData
             bld.Append(vbCr & " Minor Err.: " & sce.NativeError)
             bld.Append(vbCr & " Source    : " & sce.Source)
 
-            For Each j In sce.NumericErrorParameters
+            For Each numPar In sce.NumericErrorParameters
 
                 ' Zero numeric parameters and empty string parameters are left out.
-                If 0 <> j Then
-                    bld.Append(vbCr & " Num. Par. : " & j)
+                If 0 <> numPar Then
+                    bld.Append(vbCr & " Num. Par. : " & numPar)
                 End If
             Next
 
-            For Each i In sce.ErrorParameters
+            For Each errPar In sce.ErrorParameters
 
-                If String.Empty <> i Then
-                    bld.Append(vbCr & " Err. Par. : " & i)
+                If String.Empty <> errPar Then
+                    bld.Append(vbCr & " Err. Par. : " & errPar)
                 End If
             Next
 
