@@ -7,10 +7,10 @@ Public Class EmployeeManager
     ''' Nothing.
     ''' </summary>
     Public Function GetPostList() As DataTable
-        Dim CustomerDB As New SQLCEData
+        Dim LocalDB As New SQLCEData
         Dim SQLSelect As String = "SELECT DISTINCT Post From Employees"
         Dim ada As New SqlCeDataAdapter( _
-            SQLSelect, CustomerDB.LocalCon)
+            SQLSelect, LocalDB.LocalCon)
         Dim dtbl As New DataTable("PostList")
 
         Try

@@ -36,8 +36,8 @@ Public Class MainForm
     End Sub
 
     Private Sub ShowEmployeeName()
-        Dim dt As New SQLCEData
-        Dim stts As StatusData = dt.GetStatus
+        Dim db As New SQLCEData
+        Dim stat As StatusData = db.GetStatus
         ' Hidden until the current status shows an employee again, so a reset leaves none shown.
         lblEmpNameLabel.Visible = False
         lblEmployeeName.Visible = False
@@ -45,12 +45,12 @@ Public Class MainForm
         lblCustomers.Visible = False
         cmdOrder.Visible = False
 
-        If Not stts Is Nothing Then
+        If Not stat Is Nothing Then
             ' EmpID 0 means no employee is set; customers and the order button stay hidden.
-            If stts.EmpID <> 0 Then
+            If stat.EmpID <> 0 Then
                 lblEmpNameLabel.Visible = True
-                Dim empName As New Employee(stts.EmpID)
-                lblEmployeeName.Text = empName.Post + "  " + empName.Name
+                Dim emp As New Employee(stat.EmpID)
+                lblEmployeeName.Text = emp.Post + "  " + emp.Name
                 lblEmployeeName.Visible = True
                 ShowSelectCustomer()
             End If
