@@ -286,7 +286,6 @@ Public Class BillForm
         ' 年月日取得
         ' *****************************
         ' CalendarをJapaneseCalendarに設定
-        Dim dTmpOut As Date
         Dim ciJapan As New CultureInfo("ja-JP")
         ' With the Japanese calendar set on this culture, "gyy" prints the era name and the
         ' two-digit year within the era instead of the Gregorian year.
@@ -307,7 +306,7 @@ Public Class BillForm
                         Brushes.Black, 100, 130)
 
             '　請求日付の出力
-            Call DrawStringRight(g, dTmpOut.Now.ToString("gyy年M月d日", ciJapan), _
+            Call DrawStringRight(g, Date.Now.ToString("gyy年M月d日", ciJapan), _
                                  New Font("ＭＳ ゴシック", 11, FontStyle.Regular), _
                                   160, 700)
 
