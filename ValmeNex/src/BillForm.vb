@@ -514,11 +514,11 @@ Public Class BillForm
     ''' <param name="s">出力文字列</param>
     ''' <param name="drawFont">フォント設定</param>
     ''' <param name="y">y座標</param>
-    ''' <param name="leftBounds">x座標</param>
+    ''' <param name="rightBounds">x座標</param>
     ''' <remarks></remarks>
-    Private Sub DrawStringRight(ByRef g As Graphics, ByVal s As String, ByVal drawFont As Font, ByVal y As Integer, ByVal leftBounds As Integer)
+    Private Sub DrawStringRight(ByRef g As Graphics, ByVal s As String, ByVal drawFont As Font, ByVal y As Integer, ByVal rightBounds As Integer)
 
-        ' Places s so that it ends at leftBounds, with x = leftBounds - measured width. The
+        ' Places s so that it ends at rightBounds, with x = rightBounds - measured width. The
         ' size is measured once for the whole string, in the font it is drawn with. The multiline
         ' branch runs only when a vbCr appears after the first character, and the strings passed
         ' in this form contain no vbCr.
@@ -533,11 +533,11 @@ Public Class BillForm
             Dim strTemp As String
             For Each strTemp In stringCollection
                 g.DrawString(strTemp, drawFont, Brushes.Black, _
-                             leftBounds - stringSize.Width, y)
+                             rightBounds - stringSize.Width, y)
                 y += stringSize.Height
             Next
         Else
-            g.DrawString(s, drawFont, Brushes.Black, leftBounds - stringSize.Width, y)
+            g.DrawString(s, drawFont, Brushes.Black, rightBounds - stringSize.Width, y)
         End If
 
     End Sub

@@ -203,10 +203,10 @@ Partial Public Class ShipForm
         End With
     End Sub
 
-    ' Draws the text right-aligned so that it ends at leftBounds.
+    ' Draws the text right-aligned so that it ends at rightBounds.
     Private Sub DrawStringRight(ByRef g As Graphics, _
         ByVal s As String, ByVal drawFont As Font, _
-        ByVal y As Integer, ByVal leftBounds As Integer)
+        ByVal y As Integer, ByVal rightBounds As Integer)
 
         Dim proposedSize As SizeF = g.MeasureString(s, drawFont)
         ' Lines are split only when a CR appears after the first character. Every line is offset
@@ -214,11 +214,11 @@ Partial Public Class ShipForm
         If s.IndexOf(vbCr) > 0 Then
             Dim ss As String() = s.Split(vbCr)
             For Each s1 As String In ss
-                g.DrawString(s1, drawFont, Brushes.Black, leftBounds - proposedSize.Width, y)
+                g.DrawString(s1, drawFont, Brushes.Black, rightBounds - proposedSize.Width, y)
                 y = y + proposedSize.Height
             Next
         Else
-            g.DrawString(s, drawFont, Brushes.Black, leftBounds - proposedSize.Width, y)
+            g.DrawString(s, drawFont, Brushes.Black, rightBounds - proposedSize.Width, y)
         End If
     End Sub
 
