@@ -5,7 +5,7 @@ Public Class MainForm
     Dim zone As Security.SecurityZone
 
     '画面ロード
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'ゾーンチェック用
         Dim args As Object = _
                System.AppDomain.CurrentDomain.GetData("APP_LAUNCH_URL")
